@@ -1,0 +1,59 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabConnect As System.Windows.Forms.TabPage
+    Friend WithEvents gbTxData As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSend As System.Windows.Forms.Button
+    Friend WithEvents txtTransmit As System.Windows.Forms.TextBox
+    Friend WithEvents btnDisconnect As System.Windows.Forms.Button
+    Friend WithEvents btnConnect As System.Windows.Forms.Button
+    Friend WithEvents cmbBaud As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPort As System.Windows.Forms.ComboBox
+    Friend WithEvents lblBaudRate As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TabConfig As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents rtbReceived As System.Windows.Forms.RichTextBox
+    Friend WithEvents btnData As System.Windows.Forms.Button
+    Friend WithEvents btnSMS1Q As System.Windows.Forms.Button
+    Friend WithEvents mtbSMS1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnSMS1 As System.Windows.Forms.Button
+    Friend WithEvents btnClr As System.Windows.Forms.Button
+    Friend WithEvents btnSMS3Q As System.Windows.Forms.Button
+    Friend WithEvents mtbSMS3 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnSMS3 As System.Windows.Forms.Button
+    Friend WithEvents btnSMS2Q As System.Windows.Forms.Button
+    Friend WithEvents mtbSMS2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnSMS2 As System.Windows.Forms.Button
+    Friend WithEvents btnRefresh As System.Windows.Forms.Button
+    Friend WithEvents btnDescriptionQ As System.Windows.Forms.Button
+    Friend WithEvents mtbDescription As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnDescription As System.Windows.Forms.Button
+    Friend WithEvents btnBattQ As System.Windows.Forms.Button
+    Friend WithEvents btnBatt As System.Windows.Forms.Button
+    Friend WithEvents TabProx As System.Windows.Forms.TabPage
+    Friend WithEvents nudGPSaqu As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnGPSaquQ As System.Windows.Forms.Button
+    Friend WithEvents lblGPSaqu As System.Windows.Forms.Label
+    Friend WithEvents btnGPSaqu As System.Windows.Forms.Button
+    Friend WithEvents btnCalQ As System.Windows.Forms.Button
+    Friend WithEvents btnCal As System.Windows.Forms.Button
+    Friend WithEvents TabFTP As System.Windows.Forms.TabPage
+    Friend WithEvents mtbPass As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnFTPpass As System.Windows.Forms.Button
+    Friend WithEvents mtbUser As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnFTPuser As System.Windows.Forms.Button
+    Friend WithEvents btnFTPQ As System.Windows.Forms.Button
+    Friend WithEvents mtbFTPserver As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnFTPserver As System.Windows.Forms.Button
+    Friend WithEvents btnAPNQ As System.Windows.Forms.Button
+    Friend WithEvents btnAPN As System.Windows.Forms.Button
+    Friend WithEvents nudRelease As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudTouch As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnReleaseQ As System.Windows.Forms.Button
+    Friend WithEvents btnTouchQ As System.Windows.Forms.Button
+    Friend WithEvents BtnRelease As System.Windows.Forms.Button
+
+End Class

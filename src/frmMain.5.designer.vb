@@ -1,0 +1,60 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnTouch As System.Windows.Forms.Button
+    Friend WithEvents btnFTPintQ As System.Windows.Forms.Button
+    Friend WithEvents lblFTPint As System.Windows.Forms.Label
+    Friend WithEvents btnFTPint As System.Windows.Forms.Button
+    Friend WithEvents mtbSMSmess As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnSMSmess As System.Windows.Forms.Button
+    Friend WithEvents btnSMSmessQ As System.Windows.Forms.Button
+    Friend WithEvents nudFTPint As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnPinQ As System.Windows.Forms.Button
+    Friend WithEvents mtbPin As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents btnPin As System.Windows.Forms.Button
+    Friend WithEvents lblRev As System.Windows.Forms.Label
+    Friend WithEvents btnRev As System.Windows.Forms.Button
+    Friend WithEvents btnSav As System.Windows.Forms.Button
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblCal As System.Windows.Forms.Label
+    Friend WithEvents btnGetConfig As System.Windows.Forms.Button
+    Friend WithEvents FileSystemWatcher1 As System.IO.FileSystemWatcher
+    Friend WithEvents TabLog As System.Windows.Forms.TabPage
+    Friend WithEvents nudLogInt As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnLogIntQ As System.Windows.Forms.Button
+    Friend WithEvents lblLogInt As System.Windows.Forms.Label
+    Friend WithEvents btnLogInt As System.Windows.Forms.Button
+    Friend WithEvents btnDownload As System.Windows.Forms.Button
+    Friend WithEvents btnCopy As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents btnEraseLog As System.Windows.Forms.Button
+    Friend WithEvents btnDownloadRaw As System.Windows.Forms.Button
+    Friend WithEvents chkProxEnable As System.Windows.Forms.CheckBox
+    Friend WithEvents TabBatt As System.Windows.Forms.TabPage
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents mtbAmpHours As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents mtbSMStimes As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents btnCalcBatt As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents lblNumDays As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblNumYears As System.Windows.Forms.Label
+    Friend WithEvents TabInput As System.Windows.Forms.TabPage
+    Friend WithEvents nudPressFSV As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents btnPressFSVQ As System.Windows.Forms.Button
+    Friend WithEvents btnPressFSV As System.Windows.Forms.Button
+    Friend WithEvents lblPressSpan As System.Windows.Forms.Label
+    Friend WithEvents lblPressZcal As System.Windows.Forms.Label
+    Friend WithEvents nudPressTime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnPressSpanQ As System.Windows.Forms.Button
+    Friend WithEvents btnPressZcalQ As System.Windows.Forms.Button
+    Friend WithEvents btnPressSpan As System.Windows.Forms.Button
+    Friend WithEvents btnPressZcal As System.Windows.Forms.Button
+    Friend WithEvents lblPressTime As System.Windows.Forms.Label
+    Friend WithEvents btnPressTimeQ As System.Windows.Forms.Button
+    Friend WithEvents btnPressTime As System.Windows.Forms.Button
+    Friend WithEvents TabGraph As System.Windows.Forms.TabPage
+
+End Class
