@@ -3,6 +3,8 @@ Partial Public Class frmMain
 
     Dim TxtReply As String
     Dim GotCR As Boolean
+    Dim DataDownload As String
+    Dim myPort As String()
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
