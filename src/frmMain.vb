@@ -11,6 +11,20 @@ Partial Public Class frmMain
 
     Public Sub New()
         InitializeComponent()
+        ' Mono never raises SerialPort.DataReceived. There a background thread hands on what
+        ' arrives while the port is open, as the event does on Windows.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Dim poll As New Thread(Sub()
+                                       Do Until IsDisposed
+                                           Try
+                                               If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then SerialPort1_DataReceived(SerialPort1, Nothing)
+                                           Catch
+                                           End Try
+                                           Thread.Sleep(1)
+                                       Loop
+                                   End Sub) With {.IsBackground = True}
+            poll.Start()
+        End If
     End Sub
 
     Private Sub InitializeMyContextMenu()
