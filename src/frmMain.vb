@@ -12,8 +12,10 @@ Partial Public Class frmMain
     Public Sub New()
         InitializeComponent()
         ' Mono never raises SerialPort.DataReceived. There a background thread hands on what
-        ' arrives while the port is open, as the event does on Windows.
+        ' arrives while the port is open, as the event does on Windows. Mono's ReadExisting also
+        ' waits for a byte when none is buffered; the short time-out makes it give up instead.
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            SerialPort1.ReadTimeout = 1
             Dim poll As New Thread(Sub()
                                        Do Until IsDisposed
                                            Try

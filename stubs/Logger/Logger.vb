@@ -66,8 +66,8 @@ Module Logger
         If LogPath Is Nothing Then Console.WriteLine(text) Else File.AppendAllText(LogPath, text & vbLf)
     End Sub
 
-    Sub Reply(text As String)
-        Dim bytes = Latin1.GetBytes(text & vbCr)
+    Sub Reply(text As String, Optional ending As String = vbCr)
+        Dim bytes = Latin1.GetBytes(text & ending)
         Port.Write(bytes, 0, bytes.Length)
         Port.Flush()
     End Sub
@@ -96,11 +96,12 @@ Module Logger
             Case "e" : Records.Clear()
             Case "l"
                 For Each r In Records
-                    Reply(String.Format("{0:dd/MM/yyyy HH:mm:ss},{1:00000},{2:00000},{3:00000},{4:00000}", New DateTime(1970, 1, 1).AddSeconds(r(0)), r(1), r(2), r(3), r(4)))
+                    Reply(String.Format("{0:dd/MM/yyyy HH:mm:ss},{1:00000},{2:00000},{3:00000},{4:00000}", New DateTime(1970, 1, 1).AddSeconds(r(0)), r(1), r(2), r(3), r(4)), vbLf)
                 Next
             Case "y"
+                ' Log records end in LF, one a line, as Lines and btnConvert's 33-character stride read them.
                 For Each r In Records
-                    Reply(String.Format("{0:x8}{1:x4}{2:x4}{3:x4}{4:x4}00000000", r(0), r(1), r(2), r(3), r(4)))
+                    Reply(String.Format("{0:x8}{1:x4}{2:x4}{3:x4}{4:x4}00000000", r(0), r(1), r(2), r(3), r(4)), vbLf)
                 Next
             Case "F" : Reply("Options=" & Hex(Options).PadLeft(8, "0"c))
             Case "f" : Reply("Server =" & Get1("fs") & "FTP Name =" & Get1("fn") & "FTP Password =" & Get1("fp") & "FTP Folder =" & Get1("ff"))

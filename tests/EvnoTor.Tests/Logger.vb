@@ -13,14 +13,14 @@ Public Class LoggerUnit
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "evnotor-logger")
     Private ReadOnly socat, unit As Process
 
-    Public Sub New(serial As String)
+    Public Sub New(serial As String, Optional answering As Boolean = True)
         Directory.CreateDirectory(dir)
         For Each f In Directory.GetFiles(dir) : File.Delete(f) : Next
         Dim other = Path.Combine(dir, "pty")
         socat = Process.Start("socat", $"pty,raw,echo=0,link={Port} pty,raw,echo=0,link={other}")
         Do Until File.Exists(Port) AndAlso File.Exists(other) : Threading.Thread.Sleep(20) : Loop
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/Logger/bin/Debug/net48/Logger.exe")
-        unit = Process.Start("mono", $"{exe} {other} {serial} {LogFile} {ImageFile}")
+        unit = Process.Start(If(answering, "mono", "sleep"), If(answering, $"{exe} {other} {serial} {LogFile} {ImageFile}", "60"))
         Threading.Thread.Sleep(700)
     End Sub
 
@@ -38,19 +38,23 @@ Public Class LoggerUnit
 
     ''' <summary>The commands the stand-in received, one a line.</summary>
     Public Function Commands() As List(Of String)
+        Wait(300)
         Return If(File.Exists(LogFile), File.ReadAllLines(LogFile).ToList(), New List(Of String))
     End Function
 
     ''' <summary>A form connected to this unit by its Connect button.</summary>
-    Public Function Connected(Optional keepSettings As Boolean = False) As EvnoTor.frmMain
-        Dim f = NewForm(keepSettings)
+    Public Function Connected(ParamArray keywords As String()) As EvnoTor.frmMain
+        Dim f = NewForm()
+        For Each k In keywords : Unlock(f, k) : Next
+        f.TabControl1.SelectedTab = f.TabConnect
         f.btnRefresh.PerformClick()
         f.cmbPort.Text = Port
-        f.btnConnect.PerformClick()
+        Assert.Empty(Answer(Sub() f.btnConnect.PerformClick()))
         Return f
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList() : f.Close() : Next
         For Each p In {unit, socat}
             If Not p.HasExited Then p.Kill()
             p.WaitForExit()

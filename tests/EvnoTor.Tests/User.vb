@@ -80,6 +80,14 @@ Public Module User
         f.btnPassword.PerformClick()
     End Sub
 
+    ''' <summary>Clicks a checkbox as a user does: its tab is shown and it takes the focus.</summary>
+    Public Sub Toggle(f As EvnoTor.frmMain, box As CheckBox)
+        f.TabControl1.SelectedTab = CType(box.Parent, TabPage)
+        box.Focus()
+        Wait(50)
+        box.Checked = Not box.Checked
+    End Sub
+
     ''' <summary>Closes the window and saves the settings, as the program does when it exits.</summary>
     Public Sub CloseAndExit(f As EvnoTor.frmMain)
         f.Close()
