@@ -184,4 +184,53 @@ Public Class SerialTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AbortStopsAUsbFirmwareLoad()
+        Dim bin = Path.Combine(Path.GetTempPath(), "usbfirm.bin")
+        File.WriteAllBytes(bin, New Byte(131071) {})
+        Using unit As New LoggerUnit("AB123456")
+            Dim f = unit.Connected("usbfirm")
+            f.TabControl1.SelectedTab = f.TabFirmware
+            Dim abort As New Timer With {.Interval = 4000}
+            AddHandler abort.Tick, Sub()
+                                       abort.Stop()
+                                       f.btnAbort.PerformClick()
+                                   End Sub
+            abort.Start()
+            Answer(Sub() f.btnGetUSBbinFile.PerformClick(), "Yes", bin)
+            Assert.Equal("Download Aborted", f.rtbReceived.Text)
+            Wait(3500)
+            Assert.InRange(New FileInfo(unit.ImageFile).Length, 8, 131064)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PinTimeZoneAndInstOffFormats()
+        Using unit As New LoggerUnit("AB123456")
+            Dim f = unit.Connected("instoff")
+            f.TabControl1.SelectedTab = f.TabConfig
+            f.mtbPin.Text = "12"
+            f.btnPin.PerformClick()
+            f.mtbPin.Text = "4321"
+            f.btnPin.PerformClick()
+            f.TabControl1.SelectedTab = f.TabFTP
+            f.nudTimeZone.Value = -3.5D
+            f.btnTimeZone.PerformClick()
+            f.TabControl1.SelectedTab = f.TabIstOff
+            f.cmbRate.Text = "5"
+            f.nudInstDur.Value = 30
+            f.dtpOff.Value = Now.AddHours(-2)
+            Assert.Equal({"Start Time Before Current Date"}, Answer(Sub() f.btnInstOffSend.PerformClick()))
+            f.dtpOff.Value = New DateTime(2030, 1, 2, 3, 4, 5)
+            f.btnInstOffSend.PerformClick()
+            f.btnInstOffQ.PerformClick()
+            Wait(300)
+            Dim sent = unit.Commands()
+            Assert.Equal({"s", "x" & New String(ChrW(0), 4), "x4321", "h-0035", "O020130030405:0030:05", "O?"}, sent)
+            Assert.Contains("InstOff=O020130030405:0030:05", f.rtbReceived.Text)
+            f.Close()
+        End Using
+    End Sub
 End Class
