@@ -47,4 +47,56 @@ Public Class StartTests
         Assert.False(f.TabControl1.TabPages.Contains(f.TabGraph))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub EachKeywordShowsItsBlock()
+        Dim f = NewForm()
+        Dim pages = Function() f.TabControl1.TabPages.Cast(Of TabPage)().ToList()
+        Dim before = pages()
+        Unlock(f, "nothing")
+        Assert.Equal(before, pages())
+        For Each k In {("FaCtOrY", f.TabFactory), ("instoff", f.TabIstOff), ("sat", f.TabSat), ("RTU", f.TabRTU), ("usbfirm", f.TabFirmware)}
+            Unlock(f, k.Item1)
+            Assert.Contains(k.Item2, pages())
+        Next
+        f.TabControl1.SelectedTab = f.TabFirmware
+        Assert.False(f.GBFTP.Visible)
+        Unlock(f, "upfirm")
+        f.TabControl1.SelectedTab = f.TabFirmware
+        Assert.True(f.GBFTP.Visible)
+        Unlock(f, "SeRvErIPx")
+        Assert.True(f.btnFTPserver.Enabled)
+        f.Close()
+
+        f = NewForm()
+        Unlock(f, "fullaccess")
+        For Each page In {f.TabFactory, f.TabGraph, f.TabProx, f.TabBatt, f.TabFirmware, f.TabSat, f.TabRTU}
+            Assert.Contains(page, pages())
+        Next
+        f.TabControl1.SelectedTab = f.TabConnect
+        Assert.True(f.gbTxData.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProximityCpAndDownLoadAreRememberedUntilReset()
+        Dim f = NewForm()
+        For Each k In {"proximity", "CP", "DownLoad"}
+            Unlock(f, k)
+        Next
+        CloseAndExit(f)
+        f = NewForm(keepSettings:=True)
+        Assert.True(f.TabControl1.TabPages.Contains(f.TabProx))
+        f.TabControl1.SelectedTab = f.TabFTP
+        Assert.True(f.gbCommand.Visible)
+        f.TabControl1.SelectedTab = f.TabLog
+        Assert.True(f.btnConvert.Visible)
+        Unlock(f, "reset")
+        CloseAndExit(f)
+        f = NewForm(keepSettings:=True)
+        Assert.False(f.TabControl1.TabPages.Contains(f.TabProx))
+        f.TabControl1.SelectedTab = f.TabLog
+        Assert.False(f.btnConvert.Visible)
+        f.Close()
+    End Sub
 End Class
