@@ -64,6 +64,12 @@ Public Class FtpTests
         f.btnLive.PerformClick()
         Assert.Equal("Live FTP Mode", f.btnLive.Text)
         Assert.False(f.tmr1.Enabled)
+        Answer(Sub() f.btnLive.PerformClick(), "Yes")
+        Assert.True(f.tmr1.Enabled)
+        f.TabControl1.SelectedTab = f.TabConnect
+        f.btnDisconnect.PerformClick()
+        Assert.Equal("Live FTP Mode", f.btnLive.Text)
+        Assert.False(f.tmr1.Enabled)
         f.Close()
 
         Dim g = NewForm()
