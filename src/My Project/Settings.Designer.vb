@@ -7,8 +7,21 @@ Namespace My
 
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
 
+        Private Shared addedHandler As Boolean
+
+        ' Saves the settings when the program exits, as MyApplication.SaveMySettingsOnExit asks.
+        Private Shared Sub AutoSaveSettings(sender As Object, e As EventArgs)
+            If My.Application.SaveMySettingsOnExit Then
+                My.Settings.Save()
+            End If
+        End Sub
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
+                If Not addedHandler Then
+                    AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                    addedHandler = True
+                End If
                 Return defaultInstance
             End Get
         End Property

@@ -66,7 +66,8 @@ Public Module User
 
     ''' <summary>A new main form, loaded as the start loads it, with the settings a new user has.</summary>
     Public Function NewForm(Optional keepSettings As Boolean = False) As EvnoTor.frmMain
-        If Not keepSettings Then EvnoTor.My.MySettings.Default.Reset()
+        ' A new start reads the saved settings back; a new user has none.
+        If keepSettings Then EvnoTor.My.MySettings.Default.Reload() Else EvnoTor.My.MySettings.Default.Reset()
         Dim f As New EvnoTor.frmMain()
         f.Show()
         Application.DoEvents()
@@ -88,9 +89,10 @@ Public Module User
         box.Checked = Not box.Checked
     End Sub
 
-    ''' <summary>Closes the window and saves the settings, as the program does when it exits.</summary>
+    ''' <summary>Closes the window and ends the program as it ends when its main form is closed.</summary>
     Public Sub CloseAndExit(f As EvnoTor.frmMain)
         f.Close()
-        EvnoTor.My.MySettings.Default.Save()
+        Dim app = EvnoTor.My.MyProject.Application
+        app.GetType().GetMethod("OnShutdown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
     End Sub
 End Module
