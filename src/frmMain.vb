@@ -26,6 +26,9 @@ Partial Public Class frmMain
                                        Loop
                                    End Sub) With {.IsBackground = True}
             poll.Start()
+            ' Mono's TreeView also selects its top node when it takes the focus with none selected;
+            ' the file list counts each selection as a click on the node, so that one is refused.
+            AddHandler trvFileList.BeforeSelect, Sub(s, e) e.Cancel = e.Action = TreeViewAction.Unknown AndAlso trvFileList.Focused AndAlso trvFileList.SelectedNode Is Nothing
         End If
     End Sub
 

@@ -98,6 +98,10 @@ Public Class FtpTests
         Dim ab = f.trvFileList.Nodes("AB123456")
         Assert.Equal(2, ab.Nodes.Count)
 
+        f.trvFileList.Focus()
+        Wait(50)
+        Assert.NotEqual(Color.LightBlue, ab.BackColor)
+        f.btnFileTree.Focus()
         f.trvFileList.SelectedNode = ab
         Assert.Equal(Color.LightBlue, ab.Nodes(1).BackColor)
         f.trvFileList.SelectedNode = ab.Nodes(1)
