@@ -29,6 +29,11 @@ Partial Public Class frmMain
             ' Mono's TreeView also selects its top node when it takes the focus with none selected;
             ' the file list counts each selection as a click on the node, so that one is refused.
             AddHandler trvFileList.BeforeSelect, Sub(s, e) e.Cancel = e.Action = TreeViewAction.Unknown AndAlso trvFileList.Focused AndAlso trvFileList.SelectedNode Is Nothing
+            ' Its NumericUpDown does not always take the Value of text set from code, as the
+            ' configuration files fill these boxes; here they take it.
+            For Each box In {nudPressFSV, nudPressAlm, nudPressDwell, nudAnaRef, nudAlarmResend, nudAtoDsamp, nudSpanCal2}
+                AddHandler box.TextChanged, Sub(s, e) If IsNumeric(s.Text) AndAlso s.Text >= s.Minimum AndAlso s.Text <= s.Maximum Then s.Value = s.Text
+            Next
         End If
     End Sub
 

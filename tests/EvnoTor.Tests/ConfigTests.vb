@@ -18,13 +18,13 @@ Public Class ConfigTests
     End Sub
 
     Friend Shared Function Shown(f As EvnoTor.frmMain) As String()
-        Return {f.mtbDescription.Text, f.mtbPin.Text, f.mtbSMS1.Text, f.mtbSMS2.Text, f.mtbSMS3.Text, f.nudGPSaqu.Text,
-            f.mtbSMSmess.Text, f.nudProxRty.Text, f.nudRelease.Text, f.nudTouch.Text, f.cmbAPN.Text, f.mtbFTPserver.Text,
-            f.mtbFTPdir.Text, f.mtbUser.Text, f.mtbPass.Text, f.nudFTPint.Text, f.nudFTPoff.Text, f.nudTimeZone.Text,
-            f.nudLogInt.Text, f.nudPressFSV.Text, f.nudPressAlm.Text, f.nudPressDwell.Text, f.nudPressTime.Text,
-            f.nudAnaRef.Text, f.mtbAnaUnits.Text, f.nudAlarmResend.Text, f.cmbSMTP.Text, f.mtbEmailUser.Text,
-            f.mtbEmailPass.Text, f.mtbSender.Text, f.mtbRec1.Text, f.mtbRec2.Text, f.mtbRec3.Text, f.nudAtoDsamp.Text,
-            f.dtpSat1.Value, f.dtpSat2.Value, f.nudSatSurRate.Text, f.nudSatSurDur.Text, f.nudSampTime2.Text,
+        Return {f.mtbDescription.Text, f.mtbPin.Text, f.mtbSMS1.Text, f.mtbSMS2.Text, f.mtbSMS3.Text, f.nudGPSaqu.Value,
+            f.mtbSMSmess.Text, f.nudProxRty.Value, f.nudRelease.Value, f.nudTouch.Value, f.cmbAPN.Text, f.mtbFTPserver.Text,
+            f.mtbFTPdir.Text, f.mtbUser.Text, f.mtbPass.Text, f.nudFTPint.Value, f.nudFTPoff.Value, f.nudTimeZone.Value,
+            f.nudLogInt.Value, f.nudPressFSV.Value, f.nudPressAlm.Value, f.nudPressDwell.Value, f.nudPressTime.Value,
+            f.nudAnaRef.Value, f.mtbAnaUnits.Text, f.nudAlarmResend.Value, f.cmbSMTP.Text, f.mtbEmailUser.Text,
+            f.mtbEmailPass.Text, f.mtbSender.Text, f.mtbRec1.Text, f.mtbRec2.Text, f.mtbRec3.Text, f.nudAtoDsamp.Value,
+            f.dtpSat1.Value, f.dtpSat2.Value, f.nudSatSurRate.Value, f.nudSatSurDur.Value, f.nudSampTime2.Value,
             f.cmbLog1.SelectedIndex, f.cmbLog2.SelectedIndex, f.cmbLog3.SelectedIndex, f.cmbLog4.SelectedIndex, f.chkSNTP.Checked, f.chkStateHigh.Checked, f.rbCh2.Checked, f.chk3Genable.Checked, f.chkSleep.Checked}.
             Select(Function(o) CStr(o)).ToArray()
     End Function

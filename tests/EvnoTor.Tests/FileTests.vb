@@ -60,14 +60,17 @@ Public Class FileTests
         f.txtSN.Text = "AB123456"
         f.mtbDescription.Text = "Tank7"
         f.chkSNTP.Checked = True
+        f.nudPressFSV.Value = 150
         Dim cfg = SaveConfigToFile(f, "load.cfg")
         f.Close()
         Using unit As New LoggerUnit("AB123456")
             Dim g = unit.Connected("FaCtOrY")
+            Unlock(g, "cal")
             g.TabControl1.SelectedTab = g.TabFactory
             Answer(Sub() g.btnFactLoad.PerformClick(), cfg, "Yes", "Yes")
             Dim sent = unit.Commands()
             Assert.Contains("nTank7", sent)
+            Assert.Contains("Po0150", sent)
             Assert.Equal("C" & Hex(UInteger.MaxValue - &H80UI - &H20000UI - &H40000UI), sent.Last())
             g.Close()
         End Using
