@@ -233,4 +233,24 @@ Public Class SerialTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ForceConnectAndFactoryDisconnect()
+        Using unit As New LoggerUnit("AB123456")
+            Dim f = NewForm()
+            Unlock(f, "FaCtOrY")
+            f.btnRefresh.PerformClick()
+            f.cmbPort.Text = LoggerUnit.Port
+            f.TabControl1.SelectedTab = f.TabFactory
+            Assert.Empty(Answer(Sub() f.btnFrcCon.PerformClick()))
+            Assert.Equal("Connected  Port: /dev/ttyUSB0", f.StatusConnect.Text)
+            Assert.True(f.SerialPort1.IsOpen)
+            Assert.True(f.btnPressFSV.Enabled)
+            f.btnFactDis.PerformClick()
+            Assert.Equal("Not Connected", f.StatusConnect.Text)
+            Assert.False(f.SerialPort1.IsOpen)
+            Assert.Empty(unit.Commands())
+            f.Close()
+        End Using
+    End Sub
 End Class
