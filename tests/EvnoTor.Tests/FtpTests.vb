@@ -13,7 +13,7 @@ Public Class FtpTests
     <Fact>
     Public Sub FtpModeUploadsSettingsAsCommandFiles()
         Dim f = ftp.Connected("AB123456")
-        Assert.Equal("Connected  Port: FTP   Serial Number: AB123456".Replace("AB123456", ""), f.StatusConnect.Text)
+        Assert.Equal("Connected  Port: FTP   Serial Number: ", f.StatusConnect.Text)
         Assert.False(f.SerialPort1.IsOpen)
         f.TabControl1.SelectedTab = f.TabConfig
         Assert.False(f.btnDescriptionQ.Enabled)

@@ -43,12 +43,10 @@ Public Class SerialTests
     <Fact>
     Public Sub NothingAnsweringSaysNoUnitDetected()
         Using unit As New LoggerUnit("", answering:=False)
-            Dim shown As List(Of String) = Nothing
             Dim f = NewForm()
             f.btnRefresh.PerformClick()
             f.cmbPort.Text = LoggerUnit.Port
-            shown = Answer(Sub() f.btnConnect.PerformClick())
-            Assert.Equal({"No unit detected"}, shown)
+            Assert.Equal({"No unit detected"}, Answer(Sub() f.btnConnect.PerformClick()))
             Assert.True(f.btnConnect.Enabled)
             Assert.False(f.SerialPort1.IsOpen)
             f.Close()
