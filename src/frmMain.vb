@@ -34,6 +34,29 @@ Partial Public Class frmMain
             For Each box In {nudPressFSV, nudPressAlm, nudPressDwell, nudAnaRef, nudAlarmResend, nudAtoDsamp, nudSpanCal2}
                 AddHandler box.TextChanged, Sub(s, e) If IsNumeric(s.Text) AndAlso s.Text >= s.Minimum AndAlso s.Text <= s.Maximum Then s.Value = s.Text
             Next
+            ' Its RichTextBox breaks lines only at LF and keeps a CR as a character, where Windows
+            ' shows each CR, and each CR LF (also one that comes in two parts), as one line end and
+            ' reports it as LF. Here the text added since the last change, from "from" on, is shown
+            ' so; text set anew leaves the caret before "from" and is looked at whole.
+            Dim from As Integer, afterCR As Boolean
+            AddHandler rtbReceived.TextChanged,
+                Sub()
+                    Dim caret = rtbReceived.SelectionStart
+                    If caret < from Then from = 0 : afterCR = False
+                    If rtbReceived.Find(If(afterCR, {ControlChars.Cr, ControlChars.Lf}, {ControlChars.Cr}), from) < 0 Then
+                        If caret > from Then from = caret : afterCR = False
+                        Return
+                    End If
+                    Dim start = from
+                    rtbReceived.Select(start, If(caret > start, caret, rtbReceived.TextLength) - start)
+                    Dim added = rtbReceived.SelectedText
+                    Dim shown = If(afterCR AndAlso added.StartsWith(vbLf), added.Substring(1), added).Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
+                    from = start + shown.Length
+                    If shown <> added Then rtbReceived.SelectedText = shown
+                    afterCR = added.EndsWith(vbCr)
+                    ' The caret stays at the end after an addition, else where it was.
+                    If shown = added OrElse caret <= start Then rtbReceived.Select(If(caret > start, from, caret), 0)
+                End Sub
         End If
     End Sub
 

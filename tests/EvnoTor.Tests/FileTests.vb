@@ -123,7 +123,7 @@ Public Class FileTests
         f.TabControl1.SelectedTab = f.TabFactory
         f.rtbReceived.Text = "before "
         Answer(Sub() f.btnReadDiag.PerformClick(), Saved("unit.dia", "DIAG modem 23dB" & vbCr & "second line"))
-        Assert.StartsWith("before DIAG modem 23dB" & vbCr, f.rtbReceived.Text)
+        Assert.StartsWith("before DIAG modem 23dB" & vbLf, f.rtbReceived.Text)
         Assert.DoesNotContain("second", f.rtbReceived.Text)
         f.Close()
     End Sub
@@ -143,12 +143,12 @@ Public Class FileTests
         Clipboard.SetText(String.Join(vbLf, records) & vbLf)
         f.btnPaste.PerformClick()
         f.btnConvert.PerformClick()
-        Assert.Equal("06/05/2027 07:08:09,00001,00002,00003,00500" & vbCr & "06/05/2027 07:09:09,00004,00005,00006,00007" & vbCr, f.rtbReceived.Text)
+        Assert.Equal("06/05/2027 07:08:09,00001,00002,00003,00500" & vbLf & "06/05/2027 07:09:09,00004,00005,00006,00007" & vbLf, f.rtbReceived.Text)
 
         Dim old = {Record(t, 10, 20), Record(t.AddHours(1), 30, 40)}.Concat(Enumerable.Repeat(New String("f"c, 16), 16382))
         f.rtbReceived.Text = String.Join(vbLf, old)
         f.btnConvert.PerformClick()
-        Assert.Equal("06/05/2027 07:08:09,00010,00020" & vbCr & "06/05/2027 08:08:09,00030,00040" & vbCr, f.rtbReceived.Text)
+        Assert.Equal("06/05/2027 07:08:09,00010,00020" & vbLf & "06/05/2027 08:08:09,00030,00040" & vbLf, f.rtbReceived.Text)
 
         f.rtbReceived.Text = String.Join(vbLf, old.Take(3))
         Assert.Equal({"Incorrect number of lines"}, Answer(Sub() f.btnConvert.PerformClick()))

@@ -134,7 +134,7 @@ Public Class FtpTests
         Assert.Empty(f.zg1.GraphPane.CurveList)
         f.btnClr.PerformClick()
         f.btnDownSelect.PerformClick()
-        Assert.StartsWith("Date and time of reading,Ch1,Ch2", f.rtbReceived.Text)
+        Assert.Equal({"Date and time of reading,Ch1,Ch2", "01/01/2027 00:00:00,00010,00020"}, f.rtbReceived.Lines.Take(2))
         f.Close()
     End Sub
 

@@ -149,6 +149,8 @@ Public Class SerialTests
             f.btnData.PerformClick()
             f.btnData.PerformClick()
             Wait(300)
+            Assert.Equal(3, f.rtbReceived.Lines.Length)
+            Assert.All(f.rtbReceived.Lines.Take(2), Sub(l) Assert.Matches("^Data [\d/: ]+ Ch1=\d{5} Ch2=\d{5} Ch3=\d{5} Ch4=\d{5}$", l))
             f.btnClr.PerformClick()
             f.TabControl1.SelectedTab = f.TabLog
             f.btnDownload.PerformClick()
@@ -161,7 +163,7 @@ Public Class SerialTests
             Wait(300)
             Assert.Matches("^[0-9a-f]{32}$", f.rtbReceived.Lines(1))
             f.btnConvert.PerformClick()
-            Assert.Equal(lines, f.rtbReceived.Text.Split(CChar(vbCr)).Where(Function(l) l <> "").ToArray())
+            Assert.Equal(lines, f.rtbReceived.Lines.Where(Function(l) l <> "").ToArray())
             f.Close()
         End Using
     End Sub
