@@ -35,27 +35,34 @@ Partial Public Class frmMain
                 AddHandler box.TextChanged, Sub(s, e) If IsNumeric(s.Text) AndAlso s.Text >= s.Minimum AndAlso s.Text <= s.Maximum Then s.Value = s.Text
             Next
             ' Its RichTextBox breaks lines only at LF and keeps a CR as a character, where Windows
-            ' shows each CR, and each CR LF (also one that comes in two parts), as one line end and
-            ' reports it as LF. Here the text added since the last change, from "from" on, is shown
-            ' so; text set anew leaves the caret before "from" and is looked at whole.
-            Dim from As Integer, afterCR As Boolean
+            ' shows each CR, and each CR LF, as one line end and reports it as LF. Here text set
+            ' anew, which leaves the caret at 0, is shown so at once; what is added, from "from" to
+            ' the caret, when the form next handles its messages, so that many small additions
+            ' (FTPDown's bytes) are looked at together.
+            Dim from As Integer, due As Boolean
+            Dim showAdded = Sub()
+                                due = False
+                                Dim caret = rtbReceived.SelectionStart
+                                If caret > from AndAlso rtbReceived.Find({ControlChars.Cr}, from) >= 0 Then
+                                    rtbReceived.Select(from, caret - from)
+                                    Dim shown = rtbReceived.SelectedText.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
+                                    from += shown.Length
+                                    rtbReceived.SelectedText = shown
+                                Else
+                                    from = caret
+                                End If
+                            End Sub
             AddHandler rtbReceived.TextChanged,
                 Sub()
                     Dim caret = rtbReceived.SelectionStart
-                    If caret < from Then from = 0 : afterCR = False
-                    If rtbReceived.Find(If(afterCR, {ControlChars.Cr, ControlChars.Lf}, {ControlChars.Cr}), from) < 0 Then
-                        If caret > from Then from = caret : afterCR = False
-                        Return
+                    If caret = 0 OrElse caret < from Then
+                        Dim whole = rtbReceived.Text
+                        from = 0
+                        If whole.Contains(vbCr) Then rtbReceived.Text = whole.Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
+                    ElseIf caret > from AndAlso Not due Then
+                        due = True
+                        BeginInvoke(showAdded)
                     End If
-                    Dim start = from
-                    rtbReceived.Select(start, If(caret > start, caret, rtbReceived.TextLength) - start)
-                    Dim added = rtbReceived.SelectedText
-                    Dim shown = If(afterCR AndAlso added.StartsWith(vbLf), added.Substring(1), added).Replace(vbCrLf, vbLf).Replace(vbCr, vbLf)
-                    from = start + shown.Length
-                    If shown <> added Then rtbReceived.SelectedText = shown
-                    afterCR = added.EndsWith(vbCr)
-                    ' The caret stays at the end after an addition, else where it was.
-                    If shown = added OrElse caret <= start Then rtbReceived.Select(If(caret > start, from, caret), 0)
                 End Sub
         End If
     End Sub

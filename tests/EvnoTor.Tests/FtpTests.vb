@@ -134,7 +134,8 @@ Public Class FtpTests
         Assert.Empty(f.zg1.GraphPane.CurveList)
         f.btnClr.PerformClick()
         f.btnDownSelect.PerformClick()
-        Assert.Equal({"Date and time of reading,Ch1,Ch2", "01/01/2027 00:00:00,00010,00020"}, f.rtbReceived.Lines.Take(2))
+        Wait(50)
+        Assert.StartsWith("Date and time of reading,Ch1,Ch2" & vbLf & "01/01/2027 00:00:00,00010,00020" & vbLf, f.rtbReceived.Text)
         f.Close()
     End Sub
 
