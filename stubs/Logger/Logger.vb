@@ -28,12 +28,15 @@ Module Logger
     Dim Battery As Integer = 100
     Dim Clock As DateTime = DateTime.Now
     Dim ClockSetAt As DateTime = DateTime.Now
-    Dim Port As FileStream
+    ' Replies go out through Port, commands come in through PortIn: Mono's FileStream is not safe
+    ' for a read on one thread and a write on another.
+    Dim Port, PortIn As FileStream
     Dim LogPath, ImagePath As String
     ReadOnly Incoming As New BlockingCollection(Of Integer)
 
     Sub Main(args As String())
-        Port = New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite)
+        Port = New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
+        PortIn = New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         Values("s") = args(1)
         LogPath = If(args.Length > 2, args(2), Nothing)
         ImagePath = If(args.Length > 3, args(3), "firmware.bin")
@@ -44,7 +47,7 @@ Module Logger
         Dim reader As New Threading.Thread(
             Sub()
                 Do
-                    Dim b = Port.ReadByte()
+                    Dim b = PortIn.ReadByte()
                     If b < 0 Then Incoming.CompleteAdding() : Return
                     Incoming.Add(b)
                 Loop
