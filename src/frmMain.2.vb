@@ -110,12 +110,13 @@ Partial Public Class frmMain
 
 
     Private Sub btnLogIntQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogIntQ.Click
+        On Error Resume Next
         ' The reply flag is cleared before sending so the wait below starts from a fresh state.
         GotCR = False
         SendMessage("z" & vbCr)
         GetReply()
         ' The reply text is converted to a decimal; non-numeric text or a value outside the
-        ' control's Minimum and Maximum raises an error.
+        ' control's Minimum and Maximum is ignored and the old value stays.
         nudLogInt.Value = TxtReply
     End Sub
 
@@ -256,19 +257,20 @@ Partial Public Class frmMain
             FTPCurrent = ((FTPsize / 86400) * (1440 / nudFTPint.Value) * FTPcosts)
         End If
         'SMS calculation
-        If mtbSMStimes.Text = 0 Then
+        ' Val reads an empty box as 0.
+        If Val(mtbSMStimes.Text) = 0 Then
             SMStimes = 0
         Else
-            SMStimes = ((SMSnumber / 86400) * ((mtbSMStimes.Text / 365)) * FTPcosts)
+            SMStimes = ((SMSnumber / 86400) * ((Val(mtbSMStimes.Text) / 365)) * FTPcosts)
         End If
 
 
         ' PressOffpc is always added and is above zero, so the divisor below is never zero.
         BaseCurrent = BaseCurrent + FTPCurrent + SMStimes + LogCost + PressOffpc
         'Convert to Amp Hours
-        lblNumDays.Text = Int(mtbAmpHours.Text / 1000 / (BaseCurrent * 24))
+        lblNumDays.Text = Int(Val(mtbAmpHours.Text) / 1000 / (BaseCurrent * 24))
         ' Whole days over 365 with one decimal place, e.g. 395 days shows 1.1.
-        lblNumYears.Text = Format(Int(mtbAmpHours.Text / 1000 / (BaseCurrent * 24)) / 365, "##.#")
+        lblNumYears.Text = Format(Int(Val(mtbAmpHours.Text) / 1000 / (BaseCurrent * 24)) / 365, "##.#")
 
     End Sub
 
@@ -281,6 +283,7 @@ Partial Public Class frmMain
 
 
     Private Sub btnPressTimeQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPressTimeQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("PS" & vbCr)
         GetReply()
@@ -305,6 +308,7 @@ Partial Public Class frmMain
         SendMessage("Po" & TXTOut & vbCr)
     End Sub
     Private Sub btnPressFSVQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPressFSVQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("PO" & vbCr)
         GetReply5()
@@ -375,6 +379,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnPressAlmQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPressAlmQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("PA" & vbCr)
         GetReply5()
@@ -422,6 +427,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnPressDwellQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPressDwellQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("PD" & vbCr)
         GetReply5()
@@ -535,6 +541,7 @@ Partial Public Class frmMain
 
 
     Private Sub btnAlarmResendQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlarmResendQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("PR" & vbCr)
         GetReply5()
@@ -560,6 +567,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnAnaRefQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnaRefQ.Click
+        On Error Resume Next
 
         GotCR = False
         SendMessage("PF" & vbCr)
@@ -797,6 +805,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnTimeZoneQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimeZoneQ.Click
+        On Error Resume Next
         GotCR = False
         ' The same letter sets the zone when followed by digits and reads it when sent alone.
         SendMessage("h" & vbCr)

@@ -108,21 +108,22 @@ Partial Public Class frmMain
             Dim request = DirectCast(FtpWebRequest.Create("ftp://" & FTPserver & "/" & mtbFTPdir.Text & "/" & txtFTPfilename.Text), FtpWebRequest)
             request.Credentials = New System.Net.NetworkCredential(mtbUser.Text, mtbPass.Text)
             request.Method = WebRequestMethods.Ftp.DownloadFile
-            Dim responseStream As Stream = request.GetResponse.GetResponseStream()
-            readCount = 1
-            While readCount >= 1
-                readCount = responseStream.Read(buffer, 0, 525000)
-                If readCount > 0 Then
-                    For z = 0 To (readCount - 1)
-                        ' Each byte is appended as a single character, so positions used by
-                        ' CreateGraph count bytes of the file.
-                        DataDownload = DataDownload & Chr(buffer(z))
-                    Next
-                    FullCount = FullCount + readCount
-                    txtDLD.Text = FullCount.ToString & " Bytes Downloaded"
-                End If
-            End While
-            responseStream.Close()
+            Using responseStream As Stream = request.GetResponse.GetResponseStream()
+                readCount = 1
+                While readCount >= 1
+                    readCount = responseStream.Read(buffer, 0, 525000)
+                    If readCount > 0 Then
+                        For z = 0 To (readCount - 1)
+                            ' Each byte is appended as a single character, so positions used by
+                            ' CreateGraph count bytes of the file.
+                            DataDownload = DataDownload & Chr(buffer(z))
+                        Next
+                        FullCount = FullCount + readCount
+                        txtDLD.Text = FullCount.ToString & " Bytes Downloaded"
+                    End If
+                End While
+                responseStream.Close()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -158,54 +159,59 @@ Partial Public Class frmMain
             Dim request = DirectCast(FtpWebRequest.Create("ftp://" & FTPserver & "/" & mtbFTPdir.Text & "/"), FtpWebRequest)
             request.Credentials = New System.Net.NetworkCredential(mtbUser.Text, mtbPass.Text)
             request.Method = WebRequestMethods.Ftp.ListDirectory
-            Dim responseStream As Stream = request.GetResponse.GetResponseStream()
-            trvFileList.Nodes.Clear()
-            trvFileList.BeginUpdate()
-            readCount = 1
-            While readCount >= 1
-                readCount = responseStream.Read(buffer, 0, 525000)
-                If readCount > 0 Then
-                    For z = 0 To (readCount - 1)
-                        If (buffer(z) <> 13) And (buffer(z) <> 10) Then
-                            XChr = Chr(buffer(z))
-                            ' CharArry and CharCount persist across Read calls, so a name split
-                            ' between two chunks is joined. LF bytes are dropped and only CR ends
-                            ' a name, so a last name with no CR after it is never added.
-                            CharArry(CharCount) = XChr
-                            CharCount = CharCount + 1
-                        End If
-                        If buffer(z) = 13 And CharCount < 33 Then
-                            FileLine = New String(CharArry)
-                            ' Files are grouped under a parent node keyed by the first 8
-                            ' characters of their name.
-                            Mname = Mid(FileLine, 1, 8)
-                            ' CharArry has 33 slots (0 to 32). All are cleared so a shorter next
-                            ' name carries no leftover characters.
-                            Array.Clear(CharArry, 0, 33)
-                            CharCount = 0
-                            ' The match is case-sensitive, and a name starting with ".csv" is
-                            ' rejected because the index must be above 0.
-                            If FileLine.IndexOf(".csv") > 0 Then
-                                If Not trvFileList.Nodes.ContainsKey(Mname) Then
-                                    trvFileList.Nodes.Add(Mname, Mname)
-                                End If
-                                trvFileList.Nodes(Mname).Nodes.Add(FileLine)
-                                Count = Count + 1
+            Using responseStream As Stream = request.GetResponse.GetResponseStream()
+                trvFileList.Nodes.Clear()
+                trvFileList.BeginUpdate()
+                readCount = 1
+                While readCount >= 1
+                    readCount = responseStream.Read(buffer, 0, 525000)
+                    If readCount > 0 Then
+                        For z = 0 To (readCount - 1)
+                            If (buffer(z) <> 13) And (buffer(z) <> 10) Then
+                                XChr = Chr(buffer(z))
+                                ' CharArry and CharCount persist across Read calls, so a name split
+                                ' between two chunks is joined. LF bytes are dropped and only CR ends
+                                ' a name, so a last name with no CR after it is never added.
+                                If CharCount < 33 Then CharArry(CharCount) = XChr
+                                CharCount = CharCount + 1
                             End If
-                        End If
-                    Next
-                    FullCount = FullCount + readCount
-                    txtDLD.Text = FullCount.ToString & " Bytes Downloaded"
-                    btnFileTree.Text = "Get Filelist ( " & Count & " files)"
-                    Application.DoEvents()
-                End If
-            End While
-            btnFileTree.Text = "Get Filelist ( " & Count & " files)"
-            ' EndUpdate and the cursor restore are repeated in the Catch so a failed listing does
-            ' not leave the tree frozen or the wait cursor showing.
-            trvFileList.EndUpdate()
-            Me.Cursor = myCursor
-            responseStream.Close()
+                            If buffer(z) = 13 And CharCount < 33 Then
+                                FileLine = New String(CharArry)
+                                ' Files are grouped under a parent node keyed by the first 8
+                                ' characters of their name.
+                                Mname = Mid(FileLine, 1, 8)
+                                ' CharArry has 33 slots (0 to 32). All are cleared so a shorter next
+                                ' name carries no leftover characters.
+                                Array.Clear(CharArry, 0, 33)
+                                CharCount = 0
+                                ' The match is case-sensitive, and a name starting with ".csv" is
+                                ' rejected because the index must be above 0.
+                                If FileLine.IndexOf(".csv") > 0 Then
+                                    If Not trvFileList.Nodes.ContainsKey(Mname) Then
+                                        trvFileList.Nodes.Add(Mname, Mname)
+                                    End If
+                                    trvFileList.Nodes(Mname).Nodes.Add(FileLine)
+                                    Count = Count + 1
+                                End If
+                            ElseIf buffer(z) = 13 Then
+                                ' A name of 33 or more characters is not listed; the next starts afresh.
+                                Array.Clear(CharArry, 0, 33)
+                                CharCount = 0
+                            End If
+                        Next
+                        FullCount = FullCount + readCount
+                        txtDLD.Text = FullCount.ToString & " Bytes Downloaded"
+                        btnFileTree.Text = "Get Filelist ( " & Count & " files)"
+                        Application.DoEvents()
+                    End If
+                End While
+                btnFileTree.Text = "Get Filelist ( " & Count & " files)"
+                ' EndUpdate and the cursor restore are repeated in the Catch so a failed listing does
+                ' not leave the tree frozen or the wait cursor showing.
+                trvFileList.EndUpdate()
+                Me.Cursor = myCursor
+                responseStream.Close()
+            End Using
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             Me.Cursor = myCursor

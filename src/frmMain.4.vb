@@ -166,33 +166,34 @@ Partial Public Class frmMain
 
             request.Method = WebRequestMethods.Ftp.DownloadFile
 
-            Dim resFromServer As Stream = request.GetResponse().GetResponseStream
-            nRead = 1
+            Using resFromServer As Stream = request.GetResponse().GetResponseStream
+                nRead = 1
 
-            ' nRead starts at 1 to enter the loop. Read returns 0 only at end of stream, which
-            ' ends it.
-            While nRead >= 1
+                ' nRead starts at 1 to enter the loop. Read returns 0 only at end of stream, which
+                ' ends it.
+                While nRead >= 1
 
-                nRead = resFromServer.Read(Buf, 0, 525000)
+                    nRead = resFromServer.Read(Buf, 0, 525000)
 
-                If nRead > 0 Then
-                    For i = 0 To nRead - 1
+                    If nRead > 0 Then
+                        For i = 0 To nRead - 1
 
-                        ' Each byte becomes one character, with no text decoding step.
-                        rtbReceived.AppendText(Chr(Buf(i)))
+                            ' Each byte becomes one character, with no text decoding step.
+                            rtbReceived.AppendText(Chr(Buf(i)))
 
-                    Next
-                    TotalRead = TotalRead + nRead
-                    ' This shows the running total across all reads.
-                    txtDLD.Text = TotalRead.ToString + " Bytes Downloaded"
-
-
-                End If
+                        Next
+                        TotalRead = TotalRead + nRead
+                        ' This shows the running total across all reads.
+                        txtDLD.Text = TotalRead.ToString + " Bytes Downloaded"
 
 
-            End While
+                    End If
 
-            resFromServer.Close()
+
+                End While
+
+                resFromServer.Close()
+            End Using
 
         Catch ex As Exception
 
@@ -243,8 +244,8 @@ Partial Public Class frmMain
                     txtCRC.Text = CRC
                     lblHex.Text = Hex(CRC)
 
-                    ' FTPFirm catches its own errors and reports none, so the next line runs
-                    ' either way.
+                    ' An upload error from FTPFirm ends in the Catch below, so the button stays
+                    ' off.
                     FTPFirm(BinFile)
                     btnFTPFirm.Enabled = True
                 End If
@@ -362,7 +363,8 @@ Partial Public Class frmMain
             reqStream.Dispose()
         Catch ex As Exception
 
-
+            ' Handed on, so the caller shows it and leaves the firmware command off.
+            Throw
 
         End Try
 
@@ -668,6 +670,7 @@ BadPORT: MsgBox(Err.Description)
     End Sub
 
     Private Sub btnAtoDsampQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAtoDsampQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("Y" & vbCr)
 

@@ -67,7 +67,7 @@ Partial Public Class frmMain
         btnGetUSBbinFile.Enabled = True
         ' Reset so the next download does not stop at its first chunk.
         Abort = False
-        btnAbort.Enabled = True
+        btnAbort.Enabled = False
     End Sub
 
     Private Sub USBFirm(BinFile As String)
@@ -217,8 +217,8 @@ Partial Public Class frmMain
 
 
         ' Any failing field shows a message and resumes at the next statement, so the remaining
-        ' fields still load. A file shorter than 2048 bytes raises the handler once for each
-        ' missing byte.
+        ' fields still load. A file that cannot be opened or is shorter than 2048 bytes ends the
+        ' load at ReadErr.
         On Error GoTo TheErr
 
         If mtbFTPserver.Text = "Default" Then
@@ -236,6 +236,7 @@ Partial Public Class frmMain
 
         If CFGFilePath.ShowDialog() = DialogResult.OK Then
             CFGFilename = CFGFilePath.FileName
+            On Error GoTo ReadErr
             Using fs As FileStream = New FileStream(CFGFilename, FileMode.Open, FileAccess.Read)
                 Using br As BinaryReader = New BinaryReader(fs)
                     'Read binary data
@@ -244,6 +245,7 @@ Partial Public Class frmMain
                     Next
                 End Using
             End Using
+            On Error GoTo TheErr
             For Y = 0 To 2047
                 ' One character per byte, so Mid positions below are the byte offset plus one; for
                 ' example Mid(configline, 17, 8) covers bytes 16 to 23. GetValue takes the 0-based
@@ -307,6 +309,10 @@ Partial Public Class frmMain
             MsgBox("Configuration Aborted", MsgBoxStyle.OkOnly, "Load Configuration")
         End If
 
+        Exit Sub
+
+ReadErr:
+        MessageBox.Show("The file could not be read:" & Err.Description, "Error!")
         Exit Sub
 
 TheErr:
@@ -652,6 +658,7 @@ TheErr:
     End Sub
 
     Private Sub btnSatDate1Q_Click(sender As Object, e As EventArgs) Handles btnSatDate1Q.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("IA" & vbCr)
         GetReplyTXT()
@@ -660,6 +667,7 @@ TheErr:
     End Sub
 
     Private Sub btnSatDate2Q_Click(sender As Object, e As EventArgs) Handles btnSatDate2Q.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("IB" & vbCr)
         GetReplyTXT()
@@ -677,10 +685,11 @@ TheErr:
     End Sub
 
     Private Sub btnSatrateQ_Click(sender As Object, e As EventArgs) Handles btnSatrateQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("IR" & vbCr)
         GetReply()
-        ' A non-numeric reply makes CInt throw.
+        ' A non-numeric reply makes CInt throw; it is ignored and the old value stays.
         nudSatSurRate.Value = CInt(TxtReply)
     End Sub
 
@@ -701,6 +710,7 @@ TheErr:
     End Sub
 
     Private Sub btnSurDurQ_Click(sender As Object, e As EventArgs) Handles btnSatSurDurQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("ID" & vbCr)
         GetReply()
@@ -729,6 +739,7 @@ TheErr:
     End Sub
 
     Private Sub btnGetRTU_Click(sender As Object, e As EventArgs) Handles btnGetRTU.Click
+        On Error GoTo NotDigits
         Dim myVal As Byte
 
         GotCR = False
@@ -737,7 +748,8 @@ TheErr:
         lblRTUch.Text = TxtReply
 
         ' Reads the nibbles back from the right, character 8 being Log1. Each character must be a
-        ' decimal digit for CByte.
+        ' decimal digit for CByte; the first that is not leaves this and the later selections as
+        ' they are.
         myVal = CByte(Mid(TxtReply, 8, 1))
         cmbLog1.SelectedIndex = myVal
 
@@ -750,6 +762,7 @@ TheErr:
         myVal = Mid(TxtReply, 5, 1)
         cmbLog4.SelectedIndex = myVal
 
+NotDigits:
     End Sub
 
     Private Sub btnSampTime2_Click(sender As Object, e As EventArgs) Handles btnSampTime2.Click

@@ -31,15 +31,17 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnSampTime2Q_Click(sender As System.Object, e As System.EventArgs) Handles btnSampTime2Q.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("MS" & vbCr)
         GetReply()
-        ' CDec throws if the reply is empty or not numeric, and assigning Value throws if the
-        ' number is outside the control's Minimum to Maximum range.
+        ' A reply that is empty, not numeric, or outside the control's Minimum to Maximum range
+        ' is ignored and the old value stays.
         nudSampTime2.Value = CDec(TxtReply)
     End Sub
 
     Private Sub btnSpanCal2Q_Click(sender As System.Object, e As System.EventArgs) Handles btnSpanCal2Q.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("MO" & vbCr)
         GetReply5()

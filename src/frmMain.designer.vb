@@ -855,7 +855,7 @@ Partial Class frmMain
         '
         Me.nudMin.Location = New System.Drawing.Point(254, 234)
         Me.nudMin.Margin = New System.Windows.Forms.Padding(2)
-        Me.nudMin.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.nudMin.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
         Me.nudMin.Name = "nudMin"
         Me.nudMin.Size = New System.Drawing.Size(32, 20)
         Me.nudMin.TabIndex = 9
@@ -877,7 +877,7 @@ Partial Class frmMain
         '
         Me.nudSec.Location = New System.Drawing.Point(307, 234)
         Me.nudSec.Margin = New System.Windows.Forms.Padding(2)
-        Me.nudSec.Maximum = New Decimal(New Integer() {60, 0, 0, 0})
+        Me.nudSec.Maximum = New Decimal(New Integer() {59, 0, 0, 0})
         Me.nudSec.Name = "nudSec"
         Me.nudSec.Size = New System.Drawing.Size(32, 20)
         Me.nudSec.TabIndex = 10

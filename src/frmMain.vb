@@ -163,15 +163,15 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Every received chunk goes through here. Because Invoke waits for the UI thread to finish,
-    ''' the serial thread stays blocked until the text has been appended.
+    ''' Every received chunk goes through here. BeginInvoke hands it to the UI thread without
+    ''' waiting, so the serial thread is never blocked while the port is being closed.
     ''' </summary>
     Private Sub ReceivedText(ByVal [text] As String)
         'check to see if we need to display data
         If rtbReceived.InvokeRequired Then
 
             Dim x As New SetTextCallback(AddressOf Me.ReceivedText)
-            Me.Invoke(x, New Object() {(text)})
+            Me.BeginInvoke(x, New Object() {(text)})
         Else
             ' GotCR is raised by any chunk that contains a carriage return, even if the reply is
             ' not yet complete. Replies are therefore parsed from the whole window text, never
@@ -406,11 +406,12 @@ errhandler:
     End Sub
 
     Private Sub btnProxRtyQ_Click(sender As Object, e As EventArgs) Handles btnProxRtyQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("r" & vbCr)
         GetReply()
         ' The 4-character reply is converted from text to the control's value. A non-numeric reply
-        ' raises an error here.
+        ' is ignored here.
         nudProxRty.Value = TxtReply
     End Sub
 
@@ -434,6 +435,7 @@ errhandler:
     End Sub
 
     Private Sub btnGPSaquQ_Click(sender As Object, e As EventArgs) Handles btnGPSaquQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("u" & vbCr)
         GetReply()
@@ -462,6 +464,9 @@ errhandler:
 
     Private Sub btnFTPQ_Click(sender As Object, e As EventArgs) Handles btnFTPQ.Click
         Dim pos As Integer
+        ' A reply that lacks a label, or none at all, makes Mid fail; the boxes from there on then
+        ' keep their text.
+        On Error GoTo NotFound
         GotCR = False
         SendMessage("f" & vbCr)
         ' The reply looks like "<server>FTP Name =...FTP Password =...FTP Folder =...". Each field
@@ -475,6 +480,7 @@ errhandler:
         pos = InStr(1, TxtReply, "FTP Folder")
         mtbPass.Text = Mid(TxtReply, InStr(TxtReply, "word =") + 6, pos - (InStr(TxtReply, "word =") + 6))
         mtbFTPdir.Text = Mid(TxtReply, InStr(TxtReply, "lder =") + 6)
+NotFound:
     End Sub
 
     Private Sub btnAPN_Click(sender As Object, e As EventArgs) Handles btnAPN.Click
@@ -498,6 +504,7 @@ errhandler:
     End Sub
 
     Private Sub btnTouchQ_Click(sender As Object, e As EventArgs) Handles btnTouchQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("cT" & vbCr)
         GetReply()
@@ -505,6 +512,7 @@ errhandler:
     End Sub
 
     Private Sub btnReleaseQ_Click(sender As Object, e As EventArgs) Handles btnReleaseQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("cR" & vbCr)
         GetReply()
@@ -517,6 +525,7 @@ errhandler:
     End Sub
 
     Private Sub btnFTPintQ_Click(sender As Object, e As EventArgs) Handles btnFTPintQ.Click
+        On Error Resume Next
         GotCR = False
         SendMessage("i" & vbCr)
         GetReply()
@@ -578,6 +587,8 @@ errhandler:
         If count = 100 Then
             ReceivedText(SerialPort1.ReadExisting())
         End If
+        ' With no CR still, the unit did not answer: TxtReply stays empty, not an older reply's.
+        If GotCR = False Then Exit Sub
         ' Cleared so the next command starts waiting afresh. The value is the 4 characters after
         ' the last "=" anywhere in the window, e.g. "Int=0015" gives "0015".
         GotCR = False
@@ -598,6 +609,7 @@ errhandler:
         If count = 100 Then
             ReceivedText(SerialPort1.ReadExisting())
         End If
+        If GotCR = False Then Exit Sub
         ' Same as GetReply, but it keeps 5 characters after the last "=".
         GotCR = False
         'find where the message has finished 
@@ -618,6 +630,7 @@ errhandler:
         If count = 100 Then
             ReceivedText(SerialPort1.ReadExisting())
         End If
+        If GotCR = False Then Exit Sub
         ' Keeps everything after the last "=" except the final character, which drops the trailing
         ' carriage return. For example, "APN=internet" plus CR has length 13 with "=" at 4, so
         ' Mid(5, 8) gives "internet". If "=" is the last character the length is -1, Mid raises,
@@ -644,6 +657,7 @@ errhandler:
         If count = 100 Then
             ReceivedText(SerialPort1.ReadExisting())
         End If
+        If GotCR = False Then Exit Sub
         ' The slice starts just past the last "Server =" (8 characters). Its length is larger than
         ' the text that remains, so Mid simply returns up to the end of the window.
         GotCR = False
@@ -664,76 +678,77 @@ errhandler:
 
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
-            Dim objStreamWriter As New StreamWriter(SaveFileDialog1.OpenFile())
+            Using objStreamWriter As New StreamWriter(SaveFileDialog1.OpenFile())
 
-            If (Not objStreamWriter Is Nothing) Then
-                ' One key=value line per setting. Some keys have a space before "=" ("SMTP =",
-                ' "Samples Interval =", "Option States ="), so any reader must match them exactly.
-                objStreamWriter.WriteLine("SN=" & txtSN.Text)
-                objStreamWriter.WriteLine("Desc=" & mtbDescription.Text)
-                objStreamWriter.WriteLine("Pin=" & mtbPin.Text)
-                objStreamWriter.WriteLine("SMS1=" & mtbSMS1.Text)
-                objStreamWriter.WriteLine("SMS2=" & mtbSMS2.Text)
-                objStreamWriter.WriteLine("SMS3=" & mtbSMS3.Text)
-                objStreamWriter.WriteLine("SMSmess=" & mtbSMSmess.Text)
-                objStreamWriter.WriteLine("Rev=" & lblRev.Text)
-                objStreamWriter.WriteLine("GPSAqu=" & nudGPSaqu.Value)
-                objStreamWriter.WriteLine("ProxRty=" & nudProxRty.Value)
-                objStreamWriter.WriteLine("Cal=" & lblCal.Text)
-                objStreamWriter.WriteLine("Touch=" & nudTouch.Value)
-                objStreamWriter.WriteLine("Release=" & nudRelease.Value)
-                objStreamWriter.WriteLine("APN=" & cmbAPN.Text)
-                objStreamWriter.WriteLine("Server=" & mtbFTPserver.Text)
-                objStreamWriter.WriteLine("Folder=" & mtbFTPdir.Text)
-                objStreamWriter.WriteLine("User=" & mtbUser.Text)
-                objStreamWriter.WriteLine("Pass=" & mtbPass.Text)
-                objStreamWriter.WriteLine("FTPint=" & nudFTPint.Value)
-                objStreamWriter.WriteLine("FTPoff=" & nudFTPoff.Value)
-                objStreamWriter.WriteLine("TimeZone=" & nudTimeZone.Value)
-                objStreamWriter.WriteLine("LogInt=" & nudLogInt.Value)
-                objStreamWriter.WriteLine("Pressure Sample=" & nudPressTime.Value)
-                objStreamWriter.WriteLine("Pressure FSV=" & nudPressFSV.Text)
-                objStreamWriter.WriteLine("Pressure Alm=" & nudPressAlm.Text)
-                objStreamWriter.WriteLine("Pressure Dwell=" & nudPressDwell.Text)
-                objStreamWriter.WriteLine("Pressure zCal=" & lblPressZcal.Text)
-                objStreamWriter.WriteLine("Pressure Span=" & lblPressSpan.Text)
-                objStreamWriter.WriteLine("Analogue Ref=" & nudAnaRef.Text)
-                objStreamWriter.WriteLine("Analogue Units=" & mtbAnaUnits.Text)
-                objStreamWriter.WriteLine("Alarm Resend=" & nudAlarmResend.Text)
-                objStreamWriter.WriteLine("SMTP =" & cmbSMTP.Text)
-                objStreamWriter.WriteLine("SMTP User=" & mtbEmailUser.Text)
-                objStreamWriter.WriteLine("SMTP Pass=" & mtbEmailPass.Text)
-                objStreamWriter.WriteLine("Email Sender=" & mtbSender.Text)
-                objStreamWriter.WriteLine("Email Recipient 1=" & mtbRec1.Text)
-                objStreamWriter.WriteLine("Email Recipient 2=" & mtbRec2.Text)
-                objStreamWriter.WriteLine("Email Recipient 3=" & mtbRec3.Text)
-                objStreamWriter.WriteLine("Samples Interval =" & nudAtoDsamp.Text)
-                If InStr(txtSN.Text, "S") <> 0 Then
-                    objStreamWriter.WriteLine("Sat Survey 1=" & dtpSat1.Value)
-                    objStreamWriter.WriteLine("Sat Survey 2=" & dtpSat2.Value)
-                    objStreamWriter.WriteLine("Sat Survey Rate=" & nudSatSurRate.Value)
-                    objStreamWriter.WriteLine("Sat Survey Duration=" & nudSatSurDur.Value)
+                If (Not objStreamWriter Is Nothing) Then
+                    ' One key=value line per setting. Some keys have a space before "=" ("SMTP =",
+                    ' "Samples Interval =", "Option States ="), so any reader must match them exactly.
+                    objStreamWriter.WriteLine("SN=" & txtSN.Text)
+                    objStreamWriter.WriteLine("Desc=" & mtbDescription.Text)
+                    objStreamWriter.WriteLine("Pin=" & mtbPin.Text)
+                    objStreamWriter.WriteLine("SMS1=" & mtbSMS1.Text)
+                    objStreamWriter.WriteLine("SMS2=" & mtbSMS2.Text)
+                    objStreamWriter.WriteLine("SMS3=" & mtbSMS3.Text)
+                    objStreamWriter.WriteLine("SMSmess=" & mtbSMSmess.Text)
+                    objStreamWriter.WriteLine("Rev=" & lblRev.Text)
+                    objStreamWriter.WriteLine("GPSAqu=" & nudGPSaqu.Value)
+                    objStreamWriter.WriteLine("ProxRty=" & nudProxRty.Value)
+                    objStreamWriter.WriteLine("Cal=" & lblCal.Text)
+                    objStreamWriter.WriteLine("Touch=" & nudTouch.Value)
+                    objStreamWriter.WriteLine("Release=" & nudRelease.Value)
+                    objStreamWriter.WriteLine("APN=" & cmbAPN.Text)
+                    objStreamWriter.WriteLine("Server=" & mtbFTPserver.Text)
+                    objStreamWriter.WriteLine("Folder=" & mtbFTPdir.Text)
+                    objStreamWriter.WriteLine("User=" & mtbUser.Text)
+                    objStreamWriter.WriteLine("Pass=" & mtbPass.Text)
+                    objStreamWriter.WriteLine("FTPint=" & nudFTPint.Value)
+                    objStreamWriter.WriteLine("FTPoff=" & nudFTPoff.Value)
+                    objStreamWriter.WriteLine("TimeZone=" & nudTimeZone.Value)
+                    objStreamWriter.WriteLine("LogInt=" & nudLogInt.Value)
+                    objStreamWriter.WriteLine("Pressure Sample=" & nudPressTime.Value)
+                    objStreamWriter.WriteLine("Pressure FSV=" & nudPressFSV.Text)
+                    objStreamWriter.WriteLine("Pressure Alm=" & nudPressAlm.Text)
+                    objStreamWriter.WriteLine("Pressure Dwell=" & nudPressDwell.Text)
+                    objStreamWriter.WriteLine("Pressure zCal=" & lblPressZcal.Text)
+                    objStreamWriter.WriteLine("Pressure Span=" & lblPressSpan.Text)
+                    objStreamWriter.WriteLine("Analogue Ref=" & nudAnaRef.Text)
+                    objStreamWriter.WriteLine("Analogue Units=" & mtbAnaUnits.Text)
+                    objStreamWriter.WriteLine("Alarm Resend=" & nudAlarmResend.Text)
+                    objStreamWriter.WriteLine("SMTP =" & cmbSMTP.Text)
+                    objStreamWriter.WriteLine("SMTP User=" & mtbEmailUser.Text)
+                    objStreamWriter.WriteLine("SMTP Pass=" & mtbEmailPass.Text)
+                    objStreamWriter.WriteLine("Email Sender=" & mtbSender.Text)
+                    objStreamWriter.WriteLine("Email Recipient 1=" & mtbRec1.Text)
+                    objStreamWriter.WriteLine("Email Recipient 2=" & mtbRec2.Text)
+                    objStreamWriter.WriteLine("Email Recipient 3=" & mtbRec3.Text)
+                    objStreamWriter.WriteLine("Samples Interval =" & nudAtoDsamp.Text)
+                    If InStr(txtSN.Text, "S") <> 0 Then
+                        objStreamWriter.WriteLine("Sat Survey 1=" & dtpSat1.Value)
+                        objStreamWriter.WriteLine("Sat Survey 2=" & dtpSat2.Value)
+                        objStreamWriter.WriteLine("Sat Survey Rate=" & nudSatSurRate.Value)
+                        objStreamWriter.WriteLine("Sat Survey Duration=" & nudSatSurDur.Value)
+                    End If
+                    If Mid(txtSN.Text, 1, 1) = "R" Or Mid(txtSN.Text, 1, 1) = "T" Then
+                        objStreamWriter.WriteLine("Sample Time=" & nudSampTime2.Value)
+                        objStreamWriter.WriteLine("RTU FSV=" & nudSpanCal2.Text)
+                        objStreamWriter.WriteLine("RTU zCal=" & lblZCal2.Text)
+                        objStreamWriter.WriteLine("RTU Span=" & lblSCal2.Text)
+                        ' Packs the four selections into 4-bit nibbles, with channel 1 lowest. Indexes
+                        ' 1, 2, 3, 4 give 1 + 32 + 768 + 16384 = 17185 = &H4321. Each index must be 0
+                        ' to 15 to stay inside its own nibble; no selection (-1) is saved as 0, "None".
+                        str = Hex(CUInt(CUInt(CUInt(CUInt(Math.Max(cmbLog1.SelectedIndex, 0)) + (Math.Max(cmbLog2.SelectedIndex, 0) * 16)) + (Math.Max(cmbLog3.SelectedIndex, 0) * 256)) + (Math.Max(cmbLog4.SelectedIndex, 0) * 4096)))
+                        ' Left-pads to 8 hex digits, e.g. "4321" becomes "00004321". Only the low 4
+                        ' digits can be non-zero.
+                        str = Strings.Right("00000000" & str, 8)
+                        ' Saving also refreshes the channel label shown on screen.
+                        lblRTUch.Text = str
+                        objStreamWriter.WriteLine("RTU channel=" & lblRTUch.Text)
+                    End If
+                    objStreamWriter.WriteLine("Option States =" & GetStates())
+                    ' Close flushes the buffered lines to the file.
+                    objStreamWriter.Close()
                 End If
-                If Mid(txtSN.Text, 1, 1) = "R" Or Mid(txtSN.Text, 1, 1) = "T" Then
-                    objStreamWriter.WriteLine("Sample Time=" & nudSampTime2.Value)
-                    objStreamWriter.WriteLine("RTU FSV=" & nudSpanCal2.Text)
-                    objStreamWriter.WriteLine("RTU zCal=" & lblZCal2.Text)
-                    objStreamWriter.WriteLine("RTU Span=" & lblSCal2.Text)
-                    ' Packs the four selections into 4-bit nibbles, with channel 1 lowest. Indexes
-                    ' 1, 2, 3, 4 give 1 + 32 + 768 + 16384 = 17185 = &H4321. Each index must be 0
-                    ' to 15 to stay inside its own nibble.
-                    str = Hex(CUInt(CUInt(CUInt(CUInt(cmbLog1.SelectedIndex) + (cmbLog2.SelectedIndex * 16)) + (cmbLog3.SelectedIndex * 256)) + (cmbLog4.SelectedIndex * 4096)))
-                    ' Left-pads to 8 hex digits, e.g. "4321" becomes "00004321". Only the low 4
-                    ' digits can be non-zero.
-                    str = Strings.Right("00000000" & str, 8)
-                    ' Saving also refreshes the channel label shown on screen.
-                    lblRTUch.Text = str
-                    objStreamWriter.WriteLine("RTU channel=" & lblRTUch.Text)
-                End If
-                objStreamWriter.WriteLine("Option States =" & GetStates())
-                ' Close flushes the buffered lines to the file.
-                objStreamWriter.Close()
-            End If
+            End Using
         End If
     End Sub
 

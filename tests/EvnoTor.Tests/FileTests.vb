@@ -29,6 +29,10 @@ Public Class FileTests
         Assert.Contains("Sat Survey Rate=7", cfg)
         Assert.Contains("RTU channel=00003021", cfg)
         Assert.Equal("Option States =FD7BFF7F", cfg.Last())
+        f.cmbLog2.SelectedIndex = -1
+        cfg = File.ReadAllLines(SaveConfigToFile(f, "unset.cfg"))
+        Assert.Contains("RTU channel=00003001", cfg)
+        Assert.Equal("Option States =FD7BFF7F", cfg.Last())
         f.Close()
 
         Dim g = NewForm()
@@ -110,9 +114,8 @@ Public Class FileTests
 
         f.nudFTPint.Value = 0
         Dim shown = Answer(Sub() f.btnReadConf.PerformClick(), BinaryConfig(2040))
-        Assert.StartsWith("An error occurred during the read:Unable to read beyond the end", shown(0))
-        Assert.Equal("Configuration Loaded", shown.Last())
-        Assert.Equal(300D, f.nudFTPint.Value)
+        Assert.StartsWith("The file could not be read:Unable to read beyond the end", Assert.Single(shown))
+        Assert.Equal(0D, f.nudFTPint.Value)
         f.Close()
     End Sub
 
@@ -187,6 +190,9 @@ Public Class FileTests
         f.nudLogInt.Value = 60 : f.nudPressTime.Value = 500 : f.nudFTPint.Value = 60 : f.mtbSMStimes.Text = "10"
         f.btnCalcBatt.PerformClick()
         Assert.Equal({"298", ".8"}, {f.lblNumDays.Text, f.lblNumYears.Text})
+        f.mtbSMStimes.Text = ""
+        f.btnCalcBatt.PerformClick()
+        Assert.Equal("298", f.lblNumDays.Text)
         f.Close()
     End Sub
 

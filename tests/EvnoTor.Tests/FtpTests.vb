@@ -88,10 +88,11 @@ Public Class FtpTests
         ftp.Holds(("AB123456_20270101.csv", "Date and time of reading,Ch1,Ch2" & vbCrLf & Csv(New DateTime(2027, 1, 1), 10, 20, 30)),
                   ("AB123456_20270102.csv", Csv(New DateTime(2027, 1, 2), 40, 50)),
                   ("CD765432_20270101.csv", Csv(New DateTime(2027, 1, 1), 1)),
+                  ("AB123456_20270103_pump_station_two.csv", Csv(New DateTime(2027, 1, 3), 5)),
                   ("AB123456.cmd", "GETMODEM"))
         Dim f = ftp.Connected("AB123456", "graph")
         f.TabControl1.SelectedTab = f.TabGraph
-        f.btnFileTree.PerformClick()
+        Assert.Empty(Answer(Sub() f.btnFileTree.PerformClick()))
         Assert.Equal("Get Filelist ( 3 files)", f.btnFileTree.Text)
         Dim groups = f.trvFileList.Nodes.Cast(Of TreeNode)().ToList()
         Assert.Equal({"AB123456", "CD765432"}, groups.Select(Function(n) n.Text).OrderBy(Function(t) t))
@@ -164,6 +165,10 @@ Public Class FtpTests
         Assert.Equal(data, File.ReadAllBytes(Path.Combine(ftp.Folder, "AB123456.bin")))
         Answer(Sub() f.btnFTPFirm.PerformClick())
         Assert.Equal("DOWNFIRM" & CInt(f.txtCRC.Text).ToString("00000"), ftp.Read("AB123456.cmd"))
+
+        f.mtbPass.Text = "wrong"
+        Assert.StartsWith("The file could not be read:", Answer(Sub() f.btnBinFile.PerformClick(), "Yes", bin).Last())
+        Assert.False(f.btnFTPFirm.Enabled)
 
         File.WriteAllBytes(bin, New Byte(99) {})
         Answer(Sub() f.btnBinFile.PerformClick(), "Yes", bin)

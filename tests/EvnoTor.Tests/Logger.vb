@@ -42,6 +42,11 @@ Public Class LoggerUnit
         Return If(File.Exists(LogFile), File.ReadAllLines(LogFile).ToList(), New List(Of String))
     End Function
 
+    ''' <summary>The unit stops answering: its process is stopped, the port stays open.</summary>
+    Public Sub Silence()
+        Process.Start("kill", $"-STOP {unit.Id}").WaitForExit()
+    End Sub
+
     ''' <summary>A form connected to this unit by its Connect button.</summary>
     Public Function Connected(ParamArray keywords As String()) As EvnoTor.frmMain
         Dim f = NewForm()

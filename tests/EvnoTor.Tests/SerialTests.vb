@@ -73,6 +73,34 @@ Public Class SerialTests
     End Sub
 
     <Fact>
+    Public Sub RepliesThatDoNotFitOrNeverComeLeaveTheBoxes()
+        Using unit As New LoggerUnit("R1234567")
+            Dim f = unit.Connected("fullaccess")
+            f.TabControl1.SelectedTab = f.TabConnect
+            For Each cmd In {"Ms5000", "Moxyz", "Yx1", "r12ab"}
+                f.txtTransmit.Text = cmd
+                f.btnSend.PerformClick()
+            Next
+            f.nudSampTime2.Value = 5 : f.nudSpanCal2.Value = 6 : f.nudAtoDsamp.Value = 7 : f.nudProxRty.Value = 8
+            f.TabControl1.SelectedTab = f.TabRTU
+            f.btnSampTime2Q.PerformClick()
+            f.btnSpanCal2Q.PerformClick()
+            f.TabControl1.SelectedTab = f.TabFactory
+            f.btnAtoDsampQ.PerformClick()
+            f.TabControl1.SelectedTab = f.TabConfig
+            f.btnProxRtyQ.PerformClick()
+            Assert.Equal({5D, 6D, 7D, 8D}, {f.nudSampTime2.Value, f.nudSpanCal2.Value, f.nudAtoDsamp.Value, f.nudProxRty.Value})
+
+            unit.Silence()
+            f.TabControl1.SelectedTab = f.TabFTP
+            f.mtbFTPserver.Text = "ftp.example"
+            Assert.Empty(Answer(Sub() f.btnFTPQ.PerformClick()))
+            Assert.Equal("ftp.example", f.mtbFTPserver.Text)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClockNowSendsTodaysDateAndTime()
         Using unit As New LoggerUnit("AB123456")
             Dim f = unit.Connected()
@@ -181,6 +209,8 @@ Public Class SerialTests
             Wait(3500)
             Assert.Equal("#" & CInt(f.txtUSBCRC.Text).ToString("00000"), unit.Commands()(1))
             Assert.Equal(data, File.ReadAllBytes(unit.ImageFile))
+            ' Once the load has ended Abort cannot be pressed, so it stops no later load.
+            Assert.False(f.btnAbort.Enabled)
             f.Close()
         End Using
     End Sub
