@@ -723,12 +723,12 @@ TheErr:
 
 
         ' Packs the four selections into nibbles, Log1 lowest. Indices 1, 2, 0 and 3 give &H3021,
-        ' sent as "00003021". Each index must be 0 to 15, and no selection (-1) cannot go into the
-        ' UInt32, so it throws.
-        myVal = cmbLog1.SelectedIndex
-        myVal = myVal + (cmbLog2.SelectedIndex * &H10)
-        myVal = myVal + (cmbLog3.SelectedIndex * &H100)
-        myVal = myVal + (cmbLog4.SelectedIndex * &H1000)
+        ' sent as "00003021". Each index must be 0 to 15; no selection (-1), which cannot go into
+        ' the UInt32, is sent as 0, "None", as the config file saves it.
+        myVal = Math.Max(cmbLog1.SelectedIndex, 0)
+        myVal = myVal + (Math.Max(cmbLog2.SelectedIndex, 0) * &H10)
+        myVal = myVal + (Math.Max(cmbLog3.SelectedIndex, 0) * &H100)
+        myVal = myVal + (Math.Max(cmbLog4.SelectedIndex, 0) * &H1000)
 
         myString = Hex(myVal)
         myString = Strings.Right("00000000" + myString, 8)

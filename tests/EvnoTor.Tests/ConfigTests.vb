@@ -49,6 +49,10 @@ Public Class ConfigTests
             g.TabControl1.SelectedTab = g.TabConnect
             Assert.Empty(Answer(Sub() g.btnGetConfig.PerformClick()))
             Assert.Equal(expected, Shown(g))
+            g.cmbLog2.SelectedIndex = -1
+            g.TabControl1.SelectedTab = g.TabRTU
+            g.btnSetRTU.PerformClick()
+            Assert.Equal("Qs00003001", unit.Commands().Last())
             g.Close()
         End Using
     End Sub
