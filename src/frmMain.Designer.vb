@@ -1221,9 +1221,9 @@ Partial Class frmMain
         Me.TabInput.Controls.Add(Me.btnAlarmResendQ)
         Me.TabInput.Controls.Add(Me.btnAnaUnitsQ)
         Me.TabInput.Controls.Add(Me.chkHighAlarm)
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
+        Me.InitializeInputProxFtpLayout()
+        Me.InitializeEmailLogSatRtuBatteryGraphLayout()
+        Me.InitializeFactoryFirmwareAboutLayout()
 
     End Sub
 End Class
