@@ -726,27 +726,27 @@ Partial Class frmMain
         Me.mtbPassword.Size = New System.Drawing.Size(73, 20)
         Me.mtbPassword.TabIndex = 0
         '
-        'TabIstOff
+        'TabInstOff
         '
-        Me.TabIstOff.BackColor = System.Drawing.Color.Gainsboro
-        Me.TabIstOff.Controls.Add(Me.chkInMin)
-        Me.TabIstOff.Controls.Add(Me.lblDurInc)
-        Me.TabIstOff.Controls.Add(Me.Label42)
-        Me.TabIstOff.Controls.Add(Me.nudInstDur)
-        Me.TabIstOff.Controls.Add(Me.cmbRate)
-        Me.TabIstOff.Controls.Add(Me.Label44)
-        Me.TabIstOff.Controls.Add(Me.Label43)
-        Me.TabIstOff.Controls.Add(Me.btnInstOffCancel)
-        Me.TabIstOff.Controls.Add(Me.btnInstOffQ)
-        Me.TabIstOff.Controls.Add(Me.btnInstOffSend)
-        Me.TabIstOff.Controls.Add(Me.Label41)
-        Me.TabIstOff.Controls.Add(Me.dtpOff)
-        Me.TabIstOff.Location = New System.Drawing.Point(4, 22)
-        Me.TabIstOff.Name = "TabIstOff"
-        Me.TabIstOff.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabIstOff.Size = New System.Drawing.Size(602, 274)
-        Me.TabIstOff.TabIndex = 12
-        Me.TabIstOff.Text = "InstOff"
+        Me.TabInstOff.BackColor = System.Drawing.Color.Gainsboro
+        Me.TabInstOff.Controls.Add(Me.chkInMin)
+        Me.TabInstOff.Controls.Add(Me.lblDurInc)
+        Me.TabInstOff.Controls.Add(Me.Label42)
+        Me.TabInstOff.Controls.Add(Me.nudInstDur)
+        Me.TabInstOff.Controls.Add(Me.cmbRate)
+        Me.TabInstOff.Controls.Add(Me.Label44)
+        Me.TabInstOff.Controls.Add(Me.Label43)
+        Me.TabInstOff.Controls.Add(Me.btnInstOffCancel)
+        Me.TabInstOff.Controls.Add(Me.btnInstOffQ)
+        Me.TabInstOff.Controls.Add(Me.btnInstOffSend)
+        Me.TabInstOff.Controls.Add(Me.Label41)
+        Me.TabInstOff.Controls.Add(Me.dtpOff)
+        Me.TabInstOff.Location = New System.Drawing.Point(4, 22)
+        Me.TabInstOff.Name = "TabInstOff"
+        Me.TabInstOff.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabInstOff.Size = New System.Drawing.Size(602, 274)
+        Me.TabInstOff.TabIndex = 12
+        Me.TabInstOff.Text = "InstOff"
         '
         'chkInMin
         '
@@ -1069,8 +1069,8 @@ Partial Class frmMain
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gpFeatures.ResumeLayout(False)
         Me.gpFeatures.PerformLayout()
-        Me.TabIstOff.ResumeLayout(False)
-        Me.TabIstOff.PerformLayout()
+        Me.TabInstOff.ResumeLayout(False)
+        Me.TabInstOff.PerformLayout()
         CType(Me.nudInstDur, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox2.ResumeLayout(False)
         CType(Me.FileSystemWatcher1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -479,7 +479,7 @@ Partial Public Class frmMain
         GetReplyTXT()
         cmbSMTP.Text = TxtReply
     End Sub
-    Private Sub btnEamilUserQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmailUserQ.Click
+    Private Sub btnEmailUserQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmailUserQ.Click
         GotCR = False
         SendMessage("EN" & vbCr)
         GetReplyTXT()
@@ -615,7 +615,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub TabQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabQ.Enter
+    Private Sub TabQ_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabQ.Enter
         ApplicationTitle.Text = My.Application.Info.Title
         ' Version.Text is used as the format template, so the numbers fill its placeholders on the
         ' first entry; once filled, later entries leave the text unchanged.
@@ -748,7 +748,7 @@ Partial Public Class frmMain
         End If
 
         If mtbPassword.Text = "instoff" Then
-            TabControl1.TabPages.Add(TabIstOff)
+            TabControl1.TabPages.Add(TabInstOff)
         End If
         If mtbPassword.Text = "sat" Then
             If Not TabControl1.TabPages.Contains(TabSat) Then
@@ -869,7 +869,7 @@ Partial Public Class frmMain
         Dim FTPcount As Integer
         Dim FileNumber As Integer
         Dim ParentNumber As Integer
-        Dim ChieldNumber As Integer
+        Dim ChildNumber As Integer
 
 
         CurrentCursor = Me.Cursor
@@ -881,8 +881,8 @@ Partial Public Class frmMain
             ' A file counts as selected when its node back color is LightBlue; only nodes one
             ' level below the roots are checked.
             For ParentNumber = 0 To trvFileList.Nodes.Count - 1
-                For ChieldNumber = 0 To trvFileList.Nodes(ParentNumber).Nodes.Count - 1
-                    If trvFileList.Nodes(ParentNumber).Nodes(ChieldNumber).BackColor = Color.LightBlue Then
+                For ChildNumber = 0 To trvFileList.Nodes(ParentNumber).Nodes.Count - 1
+                    If trvFileList.Nodes(ParentNumber).Nodes(ChildNumber).BackColor = Color.LightBlue Then
                         FTPcount = FTPcount + 1
                     End If
                 Next
@@ -899,11 +899,11 @@ Partial Public Class frmMain
             End If
             FileNumber = 0
             For ParentNumber = 0 To trvFileList.Nodes.Count - 1
-                For ChieldNumber = 0 To trvFileList.Nodes(ParentNumber).Nodes.Count - 1
-                    If trvFileList.Nodes(ParentNumber).Nodes(ChieldNumber).BackColor = Color.LightBlue Then
+                For ChildNumber = 0 To trvFileList.Nodes(ParentNumber).Nodes.Count - 1
+                    If trvFileList.Nodes(ParentNumber).Nodes(ChildNumber).BackColor = Color.LightBlue Then
                         ' The file name box carries the name of the file FTPDown fetches, so it is
                         ' set before each call.
-                        txtFTPfilename.Text = trvFileList.Nodes(ParentNumber).Nodes(ChieldNumber).Text
+                        txtFTPfilename.Text = trvFileList.Nodes(ParentNumber).Nodes(ChildNumber).Text
                         ' Progress is set from files already done, before the next download, e.g.
                         ' the third of 4 files shows 50. With no selection this line never runs,
                         ' so there is no division by zero.

@@ -219,7 +219,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub trvFileList_AfterSelect1(sender As Object, e As TreeViewEventArgs) Handles trvFileList.AfterSelect
+    Private Sub trvFileList_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles trvFileList.AfterSelect
 
         Dim z As Integer
         Dim CountZ As Integer = 0
@@ -470,35 +470,33 @@ Partial Public Class frmMain
         ' the bits above &H2000000 always stay set, so Hex always yields 8 digits. For example,
         ' only chkProxEnable, chkStateHigh and chkStateLow checked gives "FFFFFFFE". Each bit is
         ' subtracted at most once from all ones, so nothing underflows.
-        Dim xx As UInt32 = UInt32.MaxValue
-        Dim temp As String
-        If chkProxEnable.Checked Then xx -= &H1UI
-        If chkState.Checked Then xx -= &H2UI
-        If chkPressAlarmSMS.Checked Then xx -= &H8UI
-        If chkLowAlarm.Checked Then xx -= &H10UI
-        If chkHighAlarm.Checked Then xx -= &H20UI
-        If chkAlarmEmail.Checked Then xx -= &H40UI
-        If chkSNTP.Checked Then xx -= &H80UI
-        If chkVolume.Checked Then xx -= &H100UI
-        If chkEmailLog.Checked Then xx -= &H200UI
-        If chkTotal.Checked Then xx -= &H400UI
-        If chkSleep.Checked Then xx -= &H800UI
-        If chkDiagLED.Checked Then xx -= &H1000UI
-        If chkFlood.Checked Then xx -= &H2000UI
-        If chkProxDiag.Checked Then xx -= &H4000UI
-        If chkSingEnd.Checked Then xx -= &H8000UI
-        If chkAlarmMins.Checked Then xx -= &H10000UI
-        If Not chkStateHigh.Checked Then xx -= &H20000UI
-        If Not chkStateLow.Checked Then xx -= &H40000UI
-        If chkSatellite.Checked Then xx -= &H80000UI
-        If chk4G.Checked Then xx -= &H100000UI
-        If chkFTPS.Checked Then xx -= &H200000UI
-        If chkAC.Checked Then xx -= &H400000UI
-        If rbCh2.Checked Then xx -= &H800000UI
-        If chkRTUAC.Checked Then xx -= &H1000000UI
-        If chk3Genable.Checked Then xx -= &H2000000UI
-        temp = Hex(xx)
-        GetStates = temp
+        Dim States As UInt32 = UInt32.MaxValue
+        If chkProxEnable.Checked Then States -= &H1UI
+        If chkState.Checked Then States -= &H2UI
+        If chkPressAlarmSMS.Checked Then States -= &H8UI
+        If chkLowAlarm.Checked Then States -= &H10UI
+        If chkHighAlarm.Checked Then States -= &H20UI
+        If chkAlarmEmail.Checked Then States -= &H40UI
+        If chkSNTP.Checked Then States -= &H80UI
+        If chkVolume.Checked Then States -= &H100UI
+        If chkEmailLog.Checked Then States -= &H200UI
+        If chkTotal.Checked Then States -= &H400UI
+        If chkSleep.Checked Then States -= &H800UI
+        If chkDiagLED.Checked Then States -= &H1000UI
+        If chkFlood.Checked Then States -= &H2000UI
+        If chkProxDiag.Checked Then States -= &H4000UI
+        If chkSingEnd.Checked Then States -= &H8000UI
+        If chkAlarmMins.Checked Then States -= &H10000UI
+        If Not chkStateHigh.Checked Then States -= &H20000UI
+        If Not chkStateLow.Checked Then States -= &H40000UI
+        If chkSatellite.Checked Then States -= &H80000UI
+        If chk4G.Checked Then States -= &H100000UI
+        If chkFTPS.Checked Then States -= &H200000UI
+        If chkAC.Checked Then States -= &H400000UI
+        If rbCh2.Checked Then States -= &H800000UI
+        If chkRTUAC.Checked Then States -= &H1000000UI
+        If chk3Genable.Checked Then States -= &H2000000UI
+        GetStates = Hex(States)
     End Function
 
     Private Sub SetStates(HexValue As String)
@@ -506,134 +504,134 @@ Partial Public Class frmMain
             ' Empty, non-hex or over-long text raises here before any checkbox changes, so all
             ' options keep their values. A missing key arrives as "0", which clears every bit: all
             ' options are enabled, chkStateHigh and chkStateLow are unchecked and rbCh2 is chosen.
-            Dim xxx As UInt32 = Convert.ToUInt32(HexValue, 16)
+            Dim States As UInt32 = Convert.ToUInt32(HexValue, 16)
             ' Each test mirrors GetStates, where a set bit means the option is off. Bit 4 is not
             ' read.
-            If (1 And xxx) = 1 Then
+            If (1 And States) = 1 Then
                 chkProxEnable.Checked = False
             Else
                 chkProxEnable.Checked = True
             End If
-            If (2 And xxx) = 2 Then
+            If (2 And States) = 2 Then
                 chkState.Checked = False
             Else
                 chkState.Checked = True
                 ' The label is set only when the state option is on and is never reset here.
                 lblCh1.Text = "Channel 1   State"
             End If
-            If (8 And xxx) = 8 Then
+            If (8 And States) = 8 Then
                 chkPressAlarmSMS.Checked = False
             Else
                 chkPressAlarmSMS.Checked = True
             End If
-            If (16 And xxx) = 16 Then
+            If (16 And States) = 16 Then
                 chkLowAlarm.Checked = False
             Else
                 chkLowAlarm.Checked = True
             End If
-            If (32 And xxx) = 32 Then
+            If (32 And States) = 32 Then
                 chkHighAlarm.Checked = False
             Else
                 chkHighAlarm.Checked = True
             End If
-            If (64 And xxx) = 64 Then
+            If (64 And States) = 64 Then
                 chkAlarmEmail.Checked = False
             Else
                 chkAlarmEmail.Checked = True
             End If
-            If (128 And xxx) = 128 Then
+            If (128 And States) = 128 Then
                 chkSNTP.Checked = False
             Else
                 chkSNTP.Checked = True
             End If
-            If (256 And xxx) = 256 Then
+            If (256 And States) = 256 Then
                 chkVolume.Checked = False
             Else
                 chkVolume.Checked = True
             End If
-            If (512 And xxx) = 512 Then
+            If (512 And States) = 512 Then
                 chkEmailLog.Checked = False
             Else
                 chkEmailLog.Checked = True
             End If
-            If (1024 And xxx) = 1024 Then
+            If (1024 And States) = 1024 Then
                 chkTotal.Checked = False
             Else
                 chkTotal.Checked = True
             End If
-            If (2048 And xxx) = 2048 Then
+            If (2048 And States) = 2048 Then
                 chkSleep.Checked = False
             Else
                 chkSleep.Checked = True
             End If
-            If (4096 And xxx) = 4096 Then
+            If (4096 And States) = 4096 Then
                 chkDiagLED.Checked = False
             Else
                 chkDiagLED.Checked = True
             End If
-            If (8192 And xxx) = 8192 Then
+            If (8192 And States) = 8192 Then
                 chkFlood.Checked = False
             Else
                 chkFlood.Checked = True
             End If
-            If (16384 And xxx) = 16384 Then
+            If (16384 And States) = 16384 Then
                 chkProxDiag.Checked = False
             Else
                 chkProxDiag.Checked = True
             End If
-            If (32768 And xxx) = 32768 Then
+            If (32768 And States) = 32768 Then
                 chkSingEnd.Checked = False
             Else
                 chkSingEnd.Checked = True
             End If
-            If (65536 And xxx) = 65536 Then
+            If (65536 And States) = 65536 Then
                 chkAlarmMins.Checked = False
             Else
                 chkAlarmMins.Checked = True
             End If
-            If (131072 And xxx) = 131072 Then
+            If (131072 And States) = 131072 Then
                 chkStateHigh.Checked = True
             Else
                 chkStateHigh.Checked = False
             End If
-            If (262144 And xxx) = 262144 Then
+            If (262144 And States) = 262144 Then
                 chkStateLow.Checked = True
             Else
                 chkStateLow.Checked = False
             End If
-            If (524288 And xxx) = 524288 Then
+            If (524288 And States) = 524288 Then
                 chkSatellite.Checked = False
             Else
                 chkSatellite.Checked = True
             End If
-            If (1048576 And xxx) = 1048576 Then
+            If (1048576 And States) = 1048576 Then
                 chk4G.Checked = False
             Else
                 chk4G.Checked = True
             End If
-            If (2097152 And xxx) = 2097152 Then
+            If (2097152 And States) = 2097152 Then
                 chkFTPS.Checked = False
             Else
                 chkFTPS.Checked = True
             End If
-            If (4194304 And xxx) = 4194304 Then
+            If (4194304 And States) = 4194304 Then
                 chkAC.Checked = False
             Else
                 chkAC.Checked = True
             End If
             ' A set bit selects rbCh1 and a clear bit selects rbCh2, matching rbCh2 clearing
             ' &H800000 in GetStates.
-            If (8388608 And xxx) = 8388608 Then
+            If (8388608 And States) = 8388608 Then
                 rbCh1.Checked = True
             Else
                 rbCh2.Checked = True
             End If
-            If (16777216 And xxx) = 16777216 Then
+            If (16777216 And States) = 16777216 Then
                 chkRTUAC.Checked = False
             Else
                 chkRTUAC.Checked = True
             End If
-            If (33554432 And xxx) = 33554432 Then
+            If (33554432 And States) = 33554432 Then
                 chk3Genable.Checked = False
             Else
                 chk3Genable.Checked = True

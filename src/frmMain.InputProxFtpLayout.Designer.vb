@@ -657,7 +657,7 @@ Partial Public Class frmMain
         Me.TabProx.BackColor = System.Drawing.Color.Gainsboro
         Me.TabProx.Controls.Add(Me.Label45)
         Me.TabProx.Controls.Add(Me.btnTemperature)
-        Me.TabProx.Controls.Add(Me.btlCalTemp)
+        Me.TabProx.Controls.Add(Me.btnCalTemp)
         Me.TabProx.Controls.Add(Me.nudTempCal)
         Me.TabProx.Controls.Add(Me.btnTempCalQ)
         Me.TabProx.Controls.Add(Me.Label37)
@@ -701,15 +701,15 @@ Partial Public Class frmMain
         Me.btnTemperature.Text = "Temperature"
         Me.btnTemperature.UseVisualStyleBackColor = True
         '
-        'btlCalTemp
+        'btnCalTemp
         '
-        Me.btlCalTemp.Location = New System.Drawing.Point(258, 74)
-        Me.btlCalTemp.Margin = New System.Windows.Forms.Padding(2)
-        Me.btlCalTemp.Name = "btlCalTemp"
-        Me.btlCalTemp.Size = New System.Drawing.Size(85, 28)
-        Me.btlCalTemp.TabIndex = 57
-        Me.btlCalTemp.Text = "Cal. Temp"
-        Me.btlCalTemp.UseVisualStyleBackColor = True
+        Me.btnCalTemp.Location = New System.Drawing.Point(258, 74)
+        Me.btnCalTemp.Margin = New System.Windows.Forms.Padding(2)
+        Me.btnCalTemp.Name = "btnCalTemp"
+        Me.btnCalTemp.Size = New System.Drawing.Size(85, 28)
+        Me.btnCalTemp.TabIndex = 57
+        Me.btnCalTemp.Text = "Cal. Temp"
+        Me.btnCalTemp.UseVisualStyleBackColor = True
         '
         'nudTempCal
         '

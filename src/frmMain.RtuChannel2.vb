@@ -83,7 +83,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub btnGetModem_Click_1(sender As System.Object, e As System.EventArgs) Handles btnGetModem.Click
+    Private Sub btnGetModem_Click(sender As System.Object, e As System.EventArgs) Handles btnGetModem.Click
         Try
             ' Any exception is shown as a message box instead of escaping the click handler.
             SendFTPMessage("GETMODEM", False)

@@ -2,7 +2,7 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label35 As System.Windows.Forms.Label
-    Friend WithEvents btlCalTemp As System.Windows.Forms.Button
+    Friend WithEvents btnCalTemp As System.Windows.Forms.Button
     Friend WithEvents nudTempCal As System.Windows.Forms.NumericUpDown
     Friend WithEvents btnTempCalQ As System.Windows.Forms.Button
     Friend WithEvents Label37 As System.Windows.Forms.Label
@@ -27,7 +27,7 @@ Partial Class frmMain
     Friend WithEvents chkSatellite As System.Windows.Forms.CheckBox
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents chk4G As System.Windows.Forms.CheckBox
-    Friend WithEvents TabIstOff As System.Windows.Forms.TabPage
+    Friend WithEvents TabInstOff As System.Windows.Forms.TabPage
     Friend WithEvents btnInstOffSend As System.Windows.Forms.Button
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents dtpOff As System.Windows.Forms.DateTimePicker

@@ -151,16 +151,16 @@ Partial Public Class frmMain
 
             Dim i As Integer
 
-            Dim logl As String
+            Dim FTPserver As String
             ' "Default" in the server box selects the fixed host; every FTP call in this form uses
             ' the same mapping.
             If mtbFTPserver.Text = "Default" Then
-                logl = "ftp.vendorco.example"
+                FTPserver = "ftp.vendorco.example"
             Else
-                logl = mtbFTPserver.Text
+                FTPserver = mtbFTPserver.Text
             End If
 
-            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & logl & "/" & mtbFTPdir.Text & "/" & txtFTPfilename.Text), FtpWebRequest)
+            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & FTPserver & "/" & mtbFTPdir.Text & "/" & txtFTPfilename.Text), FtpWebRequest)
 
             request.Credentials = New NetworkCredential(mtbUser.Text, mtbPass.Text)
 
@@ -300,13 +300,13 @@ Partial Public Class frmMain
 
         Try
             Dim CRC As UInt16
-            Dim logl As String
+            Dim FTPserver As String
             If mtbFTPserver.Text = "Default" Then
-                logl = "ftp.vendorco.example"
+                FTPserver = "ftp.vendorco.example"
             Else
-                logl = mtbFTPserver.Text
+                FTPserver = mtbFTPserver.Text
             End If
-            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & logl & "/" & mtbFTPdir.Text & "/" & txtSN.Text & ".cmd"), FtpWebRequest)
+            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & FTPserver & "/" & mtbFTPdir.Text & "/" & txtSN.Text & ".cmd"), FtpWebRequest)
 
 
             request.Credentials = New NetworkCredential(mtbUser.Text, mtbPass.Text)
@@ -340,13 +340,13 @@ Partial Public Class frmMain
         Try
 
 
-            Dim logl As String
+            Dim FTPserver As String
             If mtbFTPserver.Text = "Default" Then
-                logl = "ftp.vendorco.example"
+                FTPserver = "ftp.vendorco.example"
             Else
-                logl = mtbFTPserver.Text
+                FTPserver = mtbFTPserver.Text
             End If
-            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & logl & "/" & mtbFTPdir.Text & "/" & txtSN.Text & ".bin"), FtpWebRequest)
+            Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & FTPserver & "/" & mtbFTPdir.Text & "/" & txtSN.Text & ".bin"), FtpWebRequest)
 
 
             request.Credentials = New NetworkCredential(mtbUser.Text, mtbPass.Text)
@@ -383,7 +383,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub SendFTPMessage(ByVal BinFile As String, ByVal SETCONFGheader As Boolean)
+    Private Sub SendFTPMessage(ByVal Message As String, ByVal SETCONFGheader As Boolean)
 
 
         Try
@@ -398,13 +398,13 @@ Partial Public Class frmMain
                 If Answer = MsgBoxResult.Yes Then
 
 
-                    Dim logl As String
+                    Dim FTPserver As String
                     If mtbFTPserver.Text = "Default" Then
-                        logl = "ftp.vendorco.example"
+                        FTPserver = "ftp.vendorco.example"
                     Else
-                        logl = mtbFTPserver.Text
+                        FTPserver = mtbFTPserver.Text
                     End If
-                    Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & logl & "/" & mtbFTPdir.Text & "/" & txtSN.Text & ".cmd"), FtpWebRequest)
+                    Dim request As FtpWebRequest = DirectCast(WebRequest.Create("ftp://" & FTPserver & "/" & mtbFTPdir.Text & "/" & txtSN.Text & ".cmd"), FtpWebRequest)
 
                     request.Credentials = New NetworkCredential(mtbUser.Text, mtbPass.Text)
                     request.Method = WebRequestMethods.Ftp.UploadFile
@@ -415,9 +415,9 @@ Partial Public Class frmMain
                     ' SendMessage always passes True, so over FTP every message is prefixed with
                     ' "SETCONFG".
                     If SETCONFGheader Then
-                        fileContents = System.Text.Encoding.ASCII.GetBytes("SETCONFG" & BinFile)
+                        fileContents = System.Text.Encoding.ASCII.GetBytes("SETCONFG" & Message)
                     Else
-                        fileContents = System.Text.Encoding.ASCII.GetBytes(BinFile)
+                        fileContents = System.Text.Encoding.ASCII.GetBytes(Message)
                     End If
 
                     reqStream.Write(fileContents, 0, fileContents.Length)
@@ -685,7 +685,7 @@ BadPORT: MsgBox(Err.Description)
     End Sub
 
 
-    Private Sub zg1_Double(ByVal sender As Object, ByVal e As System.EventArgs) Handles zg1.DoubleClick
+    Private Sub zg1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles zg1.DoubleClick
         Dim myPane As GraphPane = zg1.GraphPane
         Dim st As String
         Try

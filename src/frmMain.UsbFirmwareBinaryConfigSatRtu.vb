@@ -396,7 +396,7 @@ TheErr:
 
     End Sub
 
-    Private Sub btlCalTemp_Click(sender As Object, e As EventArgs) Handles btlCalTemp.Click
+    Private Sub btnCalTemp_Click(sender As Object, e As EventArgs) Handles btnCalTemp.Click
         Dim X As String
         ' Sent in tenths: 2.5 becomes "0025".
         X = Format(nudTempCal.Value * 10, "0000")
@@ -697,19 +697,19 @@ TheErr:
         SendMessage("IR" & Format(nudSatSurRate.Value, "0000") & vbCr)
     End Sub
 
-    Private Sub rbCh1_CheckedChanged(sender As Object, e As EventArgs) Handles rbCh1.Click
+    Private Sub rbCh1_Click(sender As Object, e As EventArgs) Handles rbCh1.Click
         SendMessage("Ic" & vbCr)
     End Sub
 
-    Private Sub rbCh2_CheckedChanged(sender As Object, e As EventArgs) Handles rbCh2.Click
+    Private Sub rbCh2_Click(sender As Object, e As EventArgs) Handles rbCh2.Click
         SendMessage("IC" & vbCr)
     End Sub
 
-    Private Sub btnSurDur_Click(sender As Object, e As EventArgs) Handles btnSatSurDur.Click
+    Private Sub btnSatSurDur_Click(sender As Object, e As EventArgs) Handles btnSatSurDur.Click
         SendMessage("ID" & Format(nudSatSurDur.Value, "0000") & vbCr)
     End Sub
 
-    Private Sub btnSurDurQ_Click(sender As Object, e As EventArgs) Handles btnSatSurDurQ.Click
+    Private Sub btnSatSurDurQ_Click(sender As Object, e As EventArgs) Handles btnSatSurDurQ.Click
         On Error Resume Next
         GotCR = False
         SendMessage("ID" & vbCr)

@@ -116,7 +116,7 @@ Partial Public Class frmMain
         ' number.
         TabControl1.TabPages.Remove(TabFactory)
         TabControl1.TabPages.Remove(TabFirmware)
-        TabControl1.TabPages.Remove(TabIstOff)
+        TabControl1.TabPages.Remove(TabInstOff)
         TabControl1.TabPages.Remove(TabSat)
         TabControl1.TabPages.Remove(TabRTU)
 

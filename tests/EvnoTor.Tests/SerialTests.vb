@@ -248,7 +248,7 @@ Public Class SerialTests
             f.TabControl1.SelectedTab = f.TabFTP
             f.nudTimeZone.Value = -3.5D
             f.btnTimeZone.PerformClick()
-            f.TabControl1.SelectedTab = f.TabIstOff
+            f.TabControl1.SelectedTab = f.TabInstOff
             f.cmbRate.Text = "5"
             f.nudInstDur.Value = 30
             f.dtpOff.Value = Now.AddHours(-2)

@@ -7,7 +7,7 @@ Public Class StartTests
         Dim f = NewForm()
         Dim expected = SerialPort.GetPortNames().Concat({"FTP"}).ToList()
         Assert.Equal(expected, f.cmbPort.Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToList())
-        For Each page In {f.TabFactory, f.TabFirmware, f.TabIstOff, f.TabSat, f.TabRTU, f.TabBatt}
+        For Each page In {f.TabFactory, f.TabFirmware, f.TabInstOff, f.TabSat, f.TabRTU, f.TabBatt}
             Assert.False(f.TabControl1.TabPages.Contains(page), page.Text)
         Next
         Assert.True(f.TabControl1.TabPages.Contains(f.TabConnect))
@@ -55,7 +55,7 @@ Public Class StartTests
         Dim before = pages()
         Unlock(f, "nothing")
         Assert.Equal(before, pages())
-        For Each k In {("FaCtOrY", f.TabFactory), ("instoff", f.TabIstOff), ("sat", f.TabSat), ("RTU", f.TabRTU), ("usbfirm", f.TabFirmware)}
+        For Each k In {("FaCtOrY", f.TabFactory), ("instoff", f.TabInstOff), ("sat", f.TabSat), ("RTU", f.TabRTU), ("usbfirm", f.TabFirmware)}
             Unlock(f, k.Item1)
             Assert.Contains(k.Item2, pages())
         Next
