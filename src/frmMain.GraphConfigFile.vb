@@ -56,7 +56,7 @@ Partial Public Class frmMain
                         End If
                         ' Only the first comma of each line is used, and the rest of the line up
                         ' to the CR is skipped. The For's Next then steps past the CR itself.
-                        Do Until (Mid(DataDownload, z, 1) = Chr(13)) Or (z > Len(DataDownload))
+                        Do Until (Mid(DataDownload, z, 1) = vbCr) Or (z > Len(DataDownload))
                             z = z + 1
                         Loop
                     End If

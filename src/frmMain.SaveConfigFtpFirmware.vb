@@ -583,7 +583,7 @@ Partial Public Class frmMain
         ' Val gives 0 for non-numeric text; BaudRate rejects 0 and jumps to BadPORT.
         SerialPort1.BaudRate = Val(cmbBaud.Text)
         SerialPort1.Parity = IO.Ports.Parity.None
-        SerialPort1.StopBits = 1
+        SerialPort1.StopBits = IO.Ports.StopBits.One
         SerialPort1.DataBits = 8
         SerialPort1.Open()
         btnConnect.Enabled = False
@@ -708,13 +708,11 @@ BadPORT: MsgBox(Err.Description)
 
     End Sub
 
-    Private Sub zg1_KeyDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles zg1.KeyDown
+    Private Sub zg1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles zg1.KeyDown
         Dim myPane As GraphPane = zg1.GraphPane
-        Dim s As String = CType(e, KeyEventArgs).KeyCode
         Try
 
-            ' For letter keys KeyCode equals the character code, so Keys.Z gives "Z".
-            If Chr(CType(s, Integer)) = "Z" Then
+            If e.KeyCode = Keys.Z Then
                 ' 488 is the normal width. Any other width counts as enlarged and is restored.
                 If zg1.Width = 488 Then
                     zg1.Width = Me.Width - 20
@@ -722,7 +720,7 @@ BadPORT: MsgBox(Err.Description)
                     zg1.Width = 488
                 End If
             End If
-            If Chr(CType(s, Integer)) = "L" Then
+            If e.KeyCode = Keys.L Then
                 Dim l As Double = -850
                 ' Non-numeric input fails conversion and is swallowed by the empty Catch.
                 l = InputBox("Add Limit Line Value", "Graph Title", l, Me.Left + 30, Me.Top + 80)

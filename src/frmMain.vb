@@ -171,7 +171,7 @@ Partial Public Class frmMain
         If rtbReceived.InvokeRequired Then
 
             Dim x As New SetTextCallback(AddressOf Me.ReceivedText)
-            Me.BeginInvoke(x, New Object() {(text)})
+            Me.BeginInvoke(x, New Object() {text})
         Else
             ' GotCR is raised by any chunk that contains a carriage return, even if the reply is
             ' not yet complete. Replies are therefore parsed from the whole window text, never
@@ -390,7 +390,7 @@ errhandler:
 
     Private Sub btnBatt_Click(sender As Object, e As EventArgs) Handles btnBatt.Click
         ' Asks for confirmation first, because "q1" resets the battery level to 100%.
-        If MsgBox("Do you want to reset the Battery to 100%." & Chr(13) & "The Battery must be changed", MsgBoxStyle.YesNo, "Battery Reset") = MsgBoxResult.Yes Then
+        If MsgBox("Do you want to reset the Battery to 100%." & vbCr & "The Battery must be changed", MsgBoxStyle.YesNo, "Battery Reset") = MsgBoxResult.Yes Then
             SendMessage("q1" & vbCr)
         End If
     End Sub
@@ -420,14 +420,14 @@ errhandler:
         GotCR = False
         SendMessage("c" & vbCr)
         GetReplyTXT()
-        lblCal.Text = (TxtReply)
+        lblCal.Text = TxtReply
     End Sub
 
     Private Sub btnCalQ_Click(sender As Object, e As EventArgs) Handles btnCalQ.Click
         GotCR = False
         SendMessage("cq" & vbCr)
         GetReplyTXT()
-        lblCal.Text = (TxtReply)
+        lblCal.Text = TxtReply
     End Sub
 
     Private Sub btnGPSaqu_Click(sender As Object, e As EventArgs) Handles btnGPSaqu.Click
@@ -736,7 +736,7 @@ errhandler:
                         ' Packs the four selections into 4-bit nibbles, with channel 1 lowest. Indexes
                         ' 1, 2, 3, 4 give 1 + 32 + 768 + 16384 = 17185 = &H4321. Each index must be 0
                         ' to 15 to stay inside its own nibble; no selection (-1) is saved as 0, "None".
-                        str = Hex(CUInt(CUInt(CUInt(CUInt(Math.Max(cmbLog1.SelectedIndex, 0)) + (Math.Max(cmbLog2.SelectedIndex, 0) * 16)) + (Math.Max(cmbLog3.SelectedIndex, 0) * 256)) + (Math.Max(cmbLog4.SelectedIndex, 0) * 4096)))
+                        str = Hex(CUInt(Math.Max(cmbLog1.SelectedIndex, 0) + Math.Max(cmbLog2.SelectedIndex, 0) * 16 + Math.Max(cmbLog3.SelectedIndex, 0) * 256 + Math.Max(cmbLog4.SelectedIndex, 0) * 4096))
                         ' Left-pads to 8 hex digits, e.g. "4321" becomes "00004321". Only the low 4
                         ' digits can be non-zero.
                         str = Strings.Right("00000000" & str, 8)
