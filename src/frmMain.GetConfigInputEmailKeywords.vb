@@ -436,41 +436,27 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnSMTP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMTP.Click
-        Dim TXTOut As String
-        TXTOut = cmbSMTP.Text
-        SendMessage("Es" & TXTOut & vbCr)
+        SendMessage("Es" & cmbSMTP.Text & vbCr)
     End Sub
     Private Sub btnEmailUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmailUser.Click
-        Dim TXTOut As String
-        TXTOut = mtbEmailUser.Text
-        SendMessage("En" & TXTOut & vbCr)
+        SendMessage("En" & mtbEmailUser.Text & vbCr)
     End Sub
     Private Sub btnEmailPass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmailPass.Click
-        Dim TXTOut As String
-        TXTOut = mtbEmailPass.Text
-        SendMessage("Ep" & TXTOut & vbCr)
+        SendMessage("Ep" & mtbEmailPass.Text & vbCr)
     End Sub
 
     Private Sub btnSender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSender.Click
-        Dim TXTOut As String
-        TXTOut = mtbSender.Text
-        SendMessage("Ed" & TXTOut & vbCr)
+        SendMessage("Ed" & mtbSender.Text & vbCr)
 
     End Sub
     Private Sub btnRec1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRec1.Click
-        Dim TXTOut As String
-        TXTOut = mtbRec1.Text
-        SendMessage("Ex" & TXTOut & vbCr)
+        SendMessage("Ex" & mtbRec1.Text & vbCr)
     End Sub
     Private Sub btnRec2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRec2.Click
-        Dim TXTOut As String
-        TXTOut = mtbRec2.Text
-        SendMessage("Ey" & TXTOut & vbCr)
+        SendMessage("Ey" & mtbRec2.Text & vbCr)
     End Sub
     Private Sub btnRec3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRec3.Click
-        Dim TXTOut As String
-        TXTOut = mtbRec3.Text
-        SendMessage("Ez" & TXTOut & vbCr)
+        SendMessage("Ez" & mtbRec3.Text & vbCr)
     End Sub
 
     Private Sub btnSMTPQ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMTPQ.Click

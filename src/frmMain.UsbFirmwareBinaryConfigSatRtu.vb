@@ -618,15 +618,13 @@ TheErr:
         ' cmbRate must hold a whole number.
         myRate = cmbRate.Text
 
-        Dim X As String
-        Dim I As String = ""
+        Dim Command As String = ""
 
-        If chkInMin.Checked = True Then I = "N" Else I = "O"
+        If chkInMin.Checked = True Then Command = "N" Else Command = "O"
         ' Example: duration 30 and rate 5 end the command with ":0030:05". A rate above 99 gives
         ' three digits.
-        I = I & Format(myDate, "ddMMyyHHmmss") & ":" & Format(myDur, "0000") & ":" & Format(myRate, "00")
-        X = I
-        SendMessage(X & vbCr)
+        Command = Command & Format(myDate, "ddMMyyHHmmss") & ":" & Format(myDur, "0000") & ":" & Format(myRate, "00")
+        SendMessage(Command & vbCr)
     End Sub
 
     Private Sub btnInstOffQ_Click(sender As Object, e As EventArgs) Handles btnInstOffQ.Click

@@ -318,8 +318,7 @@ errhandler:
         mtbSMS1.Text = TxtReply
     End Sub
     Private Sub btnSMS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMS1.Click
-        Dim MyMTB80 As String = mtbSMS1.Text
-        SendMessage("p1" & MyMTB80 & vbCr)
+        SendMessage("p1" & mtbSMS1.Text & vbCr)
     End Sub
 
     Private Sub btnClr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClr.Click
@@ -328,13 +327,11 @@ errhandler:
     End Sub
 
     Private Sub btnSMS2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMS2.Click
-        Dim MyMTB80 As String = mtbSMS2.Text
-        SendMessage("p2" & MyMTB80 & vbCr)
+        SendMessage("p2" & mtbSMS2.Text & vbCr)
     End Sub
 
     Private Sub btnSMS3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMS3.Click
-        Dim MyMTB80 As String = mtbSMS3.Text
-        SendMessage("p3" & MyMTB80 & vbCr)
+        SendMessage("p3" & mtbSMS3.Text & vbCr)
     End Sub
 
     Private Sub btnSMS2Q_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMS2Q.Click
@@ -443,23 +440,19 @@ errhandler:
     End Sub
 
     Private Sub btnFTPserver_Click(sender As Object, e As EventArgs) Handles btnFTPserver.Click
-        Dim MyMTB80 As String = mtbFTPserver.Text
-        SendMessage("fs" & MyMTB80 & vbCr)
+        SendMessage("fs" & mtbFTPserver.Text & vbCr)
     End Sub
 
     Private Sub btnFTPuser_Click(sender As Object, e As EventArgs) Handles btnFTPuser.Click
-        Dim MyMTB80 As String = mtbUser.Text
-        SendMessage("fn" & MyMTB80 & vbCr)
+        SendMessage("fn" & mtbUser.Text & vbCr)
     End Sub
 
     Private Sub btnFTPpass_Click(sender As Object, e As EventArgs) Handles btnFTPpass.Click
-        Dim MyMTB80 As String = mtbPass.Text
-        SendMessage("fp" & MyMTB80 & vbCr)
+        SendMessage("fp" & mtbPass.Text & vbCr)
     End Sub
 
     Private Sub btnFTPdir_Click(sender As Object, e As EventArgs) Handles btnFTPdir.Click
-        Dim MyMTB80 As String = mtbFTPdir.Text
-        SendMessage("ff" & MyMTB80 & vbCr)
+        SendMessage("ff" & mtbFTPdir.Text & vbCr)
     End Sub
 
     Private Sub btnFTPQ_Click(sender As Object, e As EventArgs) Handles btnFTPQ.Click
@@ -484,8 +477,7 @@ NotFound:
     End Sub
 
     Private Sub btnAPN_Click(sender As Object, e As EventArgs) Handles btnAPN.Click
-        Dim MyMTB80 As String = cmbAPN.Text
-        SendMessage("a" & MyMTB80 & vbCr)
+        SendMessage("a" & cmbAPN.Text & vbCr)
     End Sub
 
     Private Sub btnAPNQ_Click(sender As Object, e As EventArgs) Handles btnAPNQ.Click
@@ -533,8 +525,7 @@ NotFound:
     End Sub
 
     Private Sub btnSMSmess_Click(sender As Object, e As EventArgs) Handles btnSMSmess.Click
-        Dim MyMTB80 As String = mtbSMSmess.Text
-        SendMessage("m" & MyMTB80 & vbCr)
+        SendMessage("m" & mtbSMSmess.Text & vbCr)
     End Sub
 
     Private Sub btnSMSmessQ_Click(sender As Object, e As EventArgs) Handles btnSMSmessQ.Click
